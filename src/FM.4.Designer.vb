@@ -1,0 +1,50 @@
+Partial Class FM
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents PanelControlNEW As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControlSEP As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents SplitterVISTE As System.Windows.Forms.Splitter
+    Friend WithEvents SplitterVOCI As System.Windows.Forms.Splitter
+    Friend WithEvents cmdContents2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdApri As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdApriFileEsistente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdApriDemoFile As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdCategorie As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdCategorieDipendenti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdCategorieCenter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdCategorieAssenze As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdCategorieSpese As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdCategorieForniture As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAiutoDataEntry As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents cmdOpzioniProgramma As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdDuplicaIn As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdSettimanali As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdPresenzeSettimanali As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAssenzeSettimanali As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdSpeseSettimanali As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdFornitureSettimanali As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage4 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents cmdModificaPresenze As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAggiungiPresenze As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdModificaAssenze As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAggiungiAssenze As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdModificaSpese As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAggiungiSpese As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdModificaForniture As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAggiungiForniture As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdPresenze As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdAssenze As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdSpese As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdForniture As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+End Class
