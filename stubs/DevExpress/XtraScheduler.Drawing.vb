@@ -1,0 +1,87 @@
+' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraScheduler.Drawing): only the members Calsano uses, written from its callers.
+Imports DevExpress.Data
+Imports DevExpress.LookAndFeel
+Imports DevExpress.Skins
+Imports DevExpress.UserSkins
+Imports DevExpress.Utils
+Imports DevExpress.Utils.Controls
+Imports DevExpress.Utils.Drawing
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraBars.Docking
+Imports DevExpress.XtraBars.Ribbon
+Imports DevExpress.XtraCharts
+Imports DevExpress.XtraCharts.Printing
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraEditors.DXErrorProvider
+Imports DevExpress.XtraEditors.Mask
+Imports DevExpress.XtraEditors.Repository
+Imports DevExpress.XtraEditors.ViewInfo
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Drawing
+Imports DevExpress.XtraGrid.Views.BandedGrid
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Card
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraNavBar
+Imports DevExpress.XtraPivotGrid
+Imports DevExpress.XtraPivotGrid.ViewInfo
+Imports DevExpress.XtraPrinting
+Imports DevExpress.XtraPrinting.Control
+Imports DevExpress.XtraPrinting.Preview
+Imports DevExpress.XtraPrintingLinks
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraScheduler.Printing
+Imports DevExpress.XtraTab
+Imports DevExpress.XtraTab.ViewInfo
+Imports DevExpress.XtraTabbedMdi
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Printing
+Imports System.Collections.Specialized
+
+Namespace DevExpress.XtraScheduler.Drawing
+
+Public Class AppointmentImageInfo
+    Public Sub New()
+    End Sub
+    Public Property Image As Image
+End Class
+
+Public Class AppointmentImageInfoCollection
+    Inherits System.Collections.ObjectModel.Collection(Of AppointmentImageInfo)
+    Public Sub New()
+    End Sub
+End Class
+
+Public Class SchedulerHitInfo
+    Public Sub New()
+    End Sub
+    Public ReadOnly Property ViewInfo As SelectableIntervalViewInfo = New SelectableIntervalViewInfo()
+End Class
+
+Public Class SelectableIntervalViewInfo
+    Public Sub New()
+    End Sub
+    Public ReadOnly Property Interval As TimeInterval = New TimeInterval()
+    Public ReadOnly Property Resource As Resource = New Resource()
+End Class
+
+Public Class TimeScaleHeader
+    Public Sub New()
+    End Sub
+    Public Property Caption As String
+    Public ReadOnly Property Interval As TimeInterval = New TimeInterval()
+    Public ReadOnly Property Scale As TimeScale = New TimeScale()
+End Class
+
+Public Class ViewInfoBase
+    Public Sub New()
+    End Sub
+    Public Function CalcHitInfo(pt As Point, layoutOnly As Boolean) As SchedulerHitInfo
+        Return Nothing
+    End Function
+End Class
+
+End Namespace

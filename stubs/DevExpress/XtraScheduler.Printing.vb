@@ -1,0 +1,107 @@
+' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraScheduler.Printing): only the members Calsano uses, written from its callers.
+Imports DevExpress.Data
+Imports DevExpress.LookAndFeel
+Imports DevExpress.Skins
+Imports DevExpress.UserSkins
+Imports DevExpress.Utils
+Imports DevExpress.Utils.Controls
+Imports DevExpress.Utils.Drawing
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraBars.Docking
+Imports DevExpress.XtraBars.Ribbon
+Imports DevExpress.XtraCharts
+Imports DevExpress.XtraCharts.Printing
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraEditors.DXErrorProvider
+Imports DevExpress.XtraEditors.Mask
+Imports DevExpress.XtraEditors.Repository
+Imports DevExpress.XtraEditors.ViewInfo
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Drawing
+Imports DevExpress.XtraGrid.Views.BandedGrid
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Card
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraNavBar
+Imports DevExpress.XtraPivotGrid
+Imports DevExpress.XtraPivotGrid.ViewInfo
+Imports DevExpress.XtraPrinting
+Imports DevExpress.XtraPrinting.Control
+Imports DevExpress.XtraPrinting.Preview
+Imports DevExpress.XtraPrintingLinks
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraScheduler.Drawing
+Imports DevExpress.XtraTab
+Imports DevExpress.XtraTab.ViewInfo
+Imports DevExpress.XtraTabbedMdi
+Imports System.Drawing.Drawing2D
+Imports System.Drawing.Printing
+Imports System.Collections.Specialized
+
+Namespace DevExpress.XtraScheduler.Printing
+
+Public Class CalendarDetailsPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+End Class
+
+Public Class DailyPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+    Public Property CalendarHeaderVisible As Boolean
+    Public ReadOnly Property PrintTime As TimeOfDayInterval = New TimeOfDayInterval()
+End Class
+
+Public Class MemoPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+End Class
+
+Public Class MonthlyPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+End Class
+
+Public Class SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+    Public Property PageSettings As PageSettings
+    Public ReadOnly Property ResourceOptions As SchedulerPrintStyleResourceOptions = New SchedulerPrintStyleResourceOptions()
+    Public Function Clone() As SchedulerPrintStyle
+        Return Nothing
+    End Function
+End Class
+
+Public Enum SchedulerPrintStyleKind
+    Daily
+    Monthly
+    Weekly
+End Enum
+
+Public Class SchedulerPrintStyleResourceOptions
+    Public Sub New()
+    End Sub
+    Public Property PrintAllResourcesOnOnePage As Boolean
+    Public Property ResourcesPerPage As Integer
+End Class
+
+Public Class TriFoldPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+End Class
+
+Public Class WeeklyPrintStyle
+    Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
+    Public Sub New()
+    End Sub
+End Class
+
+End Namespace
