@@ -20,7 +20,7 @@ Public Class Calendario
 
     Public Sub New(ByVal Impostazioni As ClasseImpostazioni)
 
-        MyBase.New(Impostazioni, Enumeratori.enDOC.Calendarios)
+        MyBase.New(Impostazioni, Enumeratori.enDOC.Calendario)
 
         ' Chiamata richiesta da Progettazione Windows Form.
         InitializeComponent()

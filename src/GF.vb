@@ -189,7 +189,7 @@ Module GF
         Dim tm As Enumeratori.enModo = EnumFromString(GetType(Enumeratori.enModo), My.Settings.Modo)
         Select Case tm
             Case Enumeratori.enModo.Dipendenti : FM.NavBarGroupDIP.Expanded = True
-            Case Enumeratori.enModo.Centers : FM.NavBarGroupCEN.Expanded = True
+            Case Enumeratori.enModo.Center : FM.NavBarGroupCEN.Expanded = True
             Case Enumeratori.enModo.Assenze : FM.NavBarGroupASS.Expanded = True
             Case Enumeratori.enModo.Spese : FM.NavBarGroupSPE.Expanded = True
             Case Enumeratori.enModo.Forniture : FM.NavBarGroupFOR.Expanded = True
@@ -210,10 +210,10 @@ Module GF
         End Try
         Select Case ta
             Case Enumeratori.enDOC.Calendario : FM.NuovaTabCAL(im)
-            Case Enumeratori.enDOC.Scheda : FM.NuovaTabCON(im)
+            Case Enumeratori.enDOC.Consultazione : FM.NuovaTabCON(im)
             Case Enumeratori.enDOC.Grafico : FM.NuovaTabGRA(im)
-            Case Enumeratori.enDOC.Stampa : FM.NuovaTabSTA(im)
-            Case Enumeratori.enDOC.Graduatoria : FM.NuovaTabTOP(im)
+            Case Enumeratori.enDOC.Statistica : FM.NuovaTabSTA(im)
+            Case Enumeratori.enDOC.TopValues : FM.NuovaTabTOP(im)
         End Select
         FM.cmdChiudiAltreSchede.PerformClick()
     End Sub

@@ -211,28 +211,28 @@ Public Class GestionePeriodo
             Case e.Item Is cmdOggi
                 ' Current periods use their own enum values. Previous periods use Shift -1, and
                 ' the "to today" variants pass True as the third argument.
-                mPeriodo.SetRange(enRange.Oggi)
+                mPeriodo.SetRange(enRange.Oggi, 0)
             Case e.Item Is cmdSettimanaCorrente
-                mPeriodo.SetRange(enRange.Settimana)
+                mPeriodo.SetRange(enRange.Settimana, 0)
             Case e.Item Is cmdMeseCorrente
-                mPeriodo.SetRange(enRange.Mese)
+                mPeriodo.SetRange(enRange.Mese, 0)
             Case e.Item Is cmdTrimestreCorrente
-                mPeriodo.SetRange(enRange.Trimestre)
+                mPeriodo.SetRange(enRange.Trimestre, 0)
             Case e.Item Is cmdSemestreCorrente
-                mPeriodo.SetRange(enRange.Semestre)
+                mPeriodo.SetRange(enRange.Semestre, 0)
             Case e.Item Is cmdAnnoCorrente
-                mPeriodo.SetRange(enRange.Anno)
+                mPeriodo.SetRange(enRange.Anno, 0)
 
             Case e.Item Is cmdSettimanaCorrenteAdOggi
-                mPeriodo.SetRange(enRange.SettimanaCorrenteAdOggi)
+                mPeriodo.SetRange(enRange.SettimanaCorrenteAdOggi, 0)
             Case e.Item Is cmdMeseCorrenteAdOggi
-                mPeriodo.SetRange(enRange.MeseCorrenteAdOggi)
+                mPeriodo.SetRange(enRange.MeseCorrenteAdOggi, 0)
             Case e.Item Is cmdTrimestreCorrenteAdOggi
-                mPeriodo.SetRange(enRange.TrimestreCorrenteAdOggi)
+                mPeriodo.SetRange(enRange.TrimestreCorrenteAdOggi, 0)
             Case e.Item Is cmdSemestreCorrenteAdOggi
-                mPeriodo.SetRange(enRange.SemestreCorrenteAdOggi)
+                mPeriodo.SetRange(enRange.SemestreCorrenteAdOggi, 0)
             Case e.Item Is cmdAnnoCorrenteAdOggi
-                mPeriodo.SetRange(enRange.AnnoCorrenteAdOggi)
+                mPeriodo.SetRange(enRange.AnnoCorrenteAdOggi, 0)
 
             Case e.Item Is cmdSettimanaScorsa
                 mPeriodo.SetRange(enRange.Settimana, -1)

@@ -174,15 +174,15 @@ Public Class ClasseOpzioniVOCI
                 mRaggruppato = My.Settings.VOCI_RaggruppatoCEN
                 mDescrizione = My.Settings.VOCI_DescrizioneCEN
                 mMostra = My.Settings.VOCI_MostraCEN
-            Case enModo.Attivita
+            Case enModo.Assenze
                 mRaggruppato = My.Settings.VOCI_RaggruppatoASS
                 mDescrizione = My.Settings.VOCI_DescrizioneASS
 
-            Case enModo.Specifiche
+            Case enModo.Spese
                 mRaggruppato = My.Settings.VOCI_RaggruppatoSPE
                 mDescrizione = My.Settings.VOCI_DescrizioneSPE
 
-            Case enModo.Fornitori
+            Case enModo.Forniture
                 mRaggruppato = My.Settings.VOCI_RaggruppatoFOR
                 mDescrizione = My.Settings.VOCI_DescrizioneFOR
         End Select
@@ -218,11 +218,11 @@ Public Class ClasseOpzioniVOCI
                     My.Settings.VOCI_DescrizioneDIP = value
                 Case enModo.Center
                     My.Settings.VOCI_DescrizioneCEN = value
-                Case enModo.Attivita
+                Case enModo.Assenze
                     My.Settings.VOCI_DescrizioneASS = value
-                Case enModo.Specifiche
+                Case enModo.Spese
                     My.Settings.VOCI_DescrizioneSPE = value
-                Case enModo.Fornitori
+                Case enModo.Forniture
                     My.Settings.VOCI_DescrizioneFOR = value
             End Select
         End Set
@@ -238,11 +238,11 @@ Public Class ClasseOpzioniVOCI
                     My.Settings.VOCI_RaggruppatoDIP = value
                 Case enModo.Center
                     My.Settings.VOCI_RaggruppatoCEN = value
-                Case enModo.Attivita
+                Case enModo.Assenze
                     My.Settings.VOCI_RaggruppatoASS = value
-                Case enModo.Specifiche
+                Case enModo.Spese
                     My.Settings.VOCI_RaggruppatoSPE = value
-                Case enModo.Fornitori
+                Case enModo.Forniture
                     My.Settings.VOCI_RaggruppatoFOR = value
             End Select
         End Set
@@ -417,7 +417,7 @@ Public Class ClassePeriodo
                 mAData = oggi
                 mNomePeriodo = My.Resources.s_OGGI
 
-            Case enRange.SettimanaCorrente
+            Case enRange.Settimana
                 mDaData = Calsano.Fz.InizioSettimana(oggi)
                 mAData = DateAdd(DateInterval.Day, 6, mDaData)
                 mNomePeriodo = My.Resources.s_SETTIMANA_CORRENTE
@@ -427,7 +427,7 @@ Public Class ClassePeriodo
                 mAData = oggi
                 mNomePeriodo = My.Resources.s_SETTIMANA_CORRENTE_AD_OGGI
 
-            Case enRange.MeseCorrente
+            Case enRange.Mese
                 mDaData = DateSerial(oggi.Year, oggi.Month, 1)
                 ' Last day of the current month: day 1 plus DaysInMonth minus 1, for example 1 Apr
                 ' + 29 = 30 Apr.
@@ -439,7 +439,7 @@ Public Class ClassePeriodo
                 mAData = oggi
                 mNomePeriodo = My.Resources.s_MESE_CORRENTE_AD_OGGI
 
-            Case enRange.TrimestreCorrente
+            Case enRange.Trimestre
                 ' Quarters are fixed calendar blocks of three months starting in January.
                 Select Case oggi.Month
                     Case 1 To 3
@@ -474,7 +474,7 @@ Public Class ClassePeriodo
                 End Select
                 mNomePeriodo = My.Resources.s_TRIMESTRE_CORRENTE_AD_OGGI
 
-            Case enRange.SemestreCorrente
+            Case enRange.Semestre
                 Select Case oggi.Month
                     Case 1 To 6
                         mDaData = DateSerial(oggi.Year, 1, 1)
@@ -496,7 +496,7 @@ Public Class ClassePeriodo
                 End Select
                 mNomePeriodo = My.Resources.s_SEMESTRE_CORRENTE_AD_OGGI
 
-            Case enRange.AnnoCorrente
+            Case enRange.Anno
                 mDaData = DateSerial(oggi.Year, 1, 1)
                 mAData = DateSerial(oggi.Year, 12, 31)
                 mNomePeriodo = My.Resources.s_ANNO_CORRENTE
@@ -525,7 +525,7 @@ Public Class ClassePeriodo
                     mAData = oggi.AddDays(mShift)
                     mNomePeriodo = My.Resources.s_DA & "... " & My.Resources.s_A & "..."
 
-                Case enRange.SettimanaCorrente, enRange.SettimanaCorrenteAdOggi
+                Case enRange.Settimana, enRange.SettimanaCorrenteAdOggi
                     ' WeekOfYear adds seven days per step. The end is always start plus 6, so the
                     ' AdOggi variant becomes a full week here unless the flag below shortens it
                     ' again.
@@ -543,7 +543,7 @@ Public Class ClassePeriodo
                     End If
                     mNomePeriodo = My.Resources.s_SETTIMANA & " " & Calsano.Fz.NumeroSettimana(mDaData) & " (" & stranno & ")"
 
-                Case enRange.MeseCorrente, enRange.MeseCorrenteAdOggi
+                Case enRange.Mese, enRange.MeseCorrenteAdOggi
                     ' The start is always day 1 here, so moving by months cannot overflow into the
                     ' next month. For example, a shift of -1 in March 2024 gives 1 Feb 2024 and an
                     ' end of 1 Feb + 28 = 29 Feb.
@@ -573,7 +573,7 @@ Public Class ClassePeriodo
                         mNomePeriodo = mDaData.ToString("MMMM yyyy")
                     End If
 
-                Case enRange.TrimestreCorrente, enRange.TrimestreCorrenteAdOggi
+                Case enRange.Trimestre, enRange.TrimestreCorrenteAdOggi
                     ' Moves by whole quarters from the quarter start, and the end is three months
                     ' later minus one day. For example, Q2 2024 shifted by -1 gives 1 Jan 2024 to
                     ' 31 Mar 2024.
@@ -582,7 +582,7 @@ Public Class ClassePeriodo
                     mAData = DateAdd(DateInterval.Day, -1, mAData)
                     mNomePeriodo = My.Resources.s_TRIMESTRE & " " & DatePart(DateInterval.Quarter, mDaData) & " (" & mDaData.Year & ")"
 
-                Case enRange.SemestreCorrente, enRange.SemestreCorrenteAdOggi
+                Case enRange.Semestre, enRange.SemestreCorrenteAdOggi
                     ' Two quarters per step, so one shift is six months. For example, 1 Jul 2024
                     ' shifted by 1 gives 1 Jan 2025 to 30 Jun 2025.
                     mDaData = DateAdd(DateInterval.Quarter, mShift * 2, mDaData)
@@ -590,7 +590,7 @@ Public Class ClassePeriodo
                     mAData = DateAdd(DateInterval.Day, -1, mAData)
                     mNomePeriodo = My.Resources.s_SEMESTRE & " " & IIf(mDaData.Month < 7, "1", "2") & " (" & mDaData.Year & ")"
 
-                Case enRange.AnnoCorrente, enRange.AnnoCorrenteAdOggi
+                Case enRange.Anno, enRange.AnnoCorrenteAdOggi
                     mDaData = DateAdd(DateInterval.Year, mShift, mDaData)
                     mAData = DateSerial(mDaData.Year, 12, 31)
                     mNomePeriodo = My.Resources.s_ANNO & " " & mDaData.Year

@@ -19,7 +19,7 @@ Public Class Statistica
 
 
     Public Sub New(ByVal Impostazioni As ClasseImpostazioni)
-        MyBase.New(Impostazioni, Enumeratori.enDOC.Statistiche)
+        MyBase.New(Impostazioni, Enumeratori.enDOC.Statistica)
 
         InitializeComponent()
         ' The merge must follow InitializeComponent, since RibbonControl1 and RibbonPage1 exist

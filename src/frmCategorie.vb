@@ -32,7 +32,7 @@ Public Class frmCategorie
                     Me.Text = My.Resources.s_CATEGORIE & " (" & My.Resources.s_DIPENDENTI & ")"
                     DTMaster.TableName = "CategorieDipendenti"
                     DTDetail.TableName = "Dipendenti"
-                Case Enumeratori.enModo.Centers
+                Case Enumeratori.enModo.Center
                     .AddImage(My.Resources.img_QUADRATO_GIALLO_SPENTO)
                     .AddImage(My.Resources.img_QUADRATO_GIALLO)
                     colIcona.UnboundType = DevExpress.Data.UnboundColumnType.Bound

@@ -20,25 +20,25 @@ Public Class frmImpostaPagina
         ' A type not listed here keeps the PageSettings defaults in the dialog and saves nothing
         ' on OK.
         Select Case TipoDoc
-            Case enDOC.s_CALENDARIO
+            Case enDOC.Calendario
                 Me.Text = Me.Text & " (" & My.Resources.s_CALENDARIO & ")"
                 ' The clone keeps edits to mPagina away from the saved settings, so Cancel leaves
                 ' them unchanged.
                 Me.mPagina.Margins = CType(My.Settings.CAL_Margins.Clone, Margins)
                 Me.mPagina.Landscape = My.Settings.CAL_Landscape
-            Case enDOC.s_CONSULTAZIONE
+            Case enDOC.Consultazione
                 Me.Text = Me.Text & " (" & My.Resources.s_CONSULTAZIONE & ")"
                 Me.mPagina.Margins = CType(My.Settings.CON_Margins.Clone, Margins)
                 Me.mPagina.Landscape = My.Settings.CON_Landscape
-            Case enDOC.s_GRAFICO
+            Case enDOC.Grafico
                 Me.Text = Me.Text & " (" & My.Resources.s_GRAFICO & ")"
                 Me.mPagina.Margins = CType(My.Settings.GRA_Margins.Clone, Margins)
                 Me.mPagina.Landscape = My.Settings.GRA_Landscape
-            Case enDOC.s_STATISTICA
+            Case enDOC.Statistica
                 Me.Text = Me.Text & " (" & My.Resources.s_STATISTICA & ")"
                 Me.mPagina.Margins = CType(My.Settings.STA_Margins.Clone, Margins)
                 Me.mPagina.Landscape = My.Settings.STA_Landscape
-            Case enDOC.s_TOPVALUES
+            Case enDOC.TopValues
                 Me.Text = Me.Text & " (" & My.Resources.s_TOPVALUES & ")"
                 Me.mPagina.Margins = CType(My.Settings.TOP_Margins.Clone, Margins)
                 Me.mPagina.Landscape = My.Settings.TOP_Landscape
@@ -102,19 +102,19 @@ Public Class frmImpostaPagina
         ' The items hold False and True, so EditValue is the Boolean that Landscape expects.
         mPagina.Landscape = dxLandscape.EditValue
         Select Case TipoDoc
-            Case enDOC.s_CALENDARIO
+            Case enDOC.Calendario
                 My.Settings.CAL_Margins = mPagina.Margins
                 My.Settings.CAL_Landscape = mPagina.Landscape
-            Case enDOC.s_CONSULTAZIONE
+            Case enDOC.Consultazione
                 My.Settings.CON_Margins = mPagina.Margins
                 My.Settings.CON_Landscape = mPagina.Landscape
-            Case enDOC.s_GRAFICO
+            Case enDOC.Grafico
                 My.Settings.GRA_Margins = mPagina.Margins
                 My.Settings.GRA_Landscape = mPagina.Landscape
-            Case enDOC.s_STATISTICA
+            Case enDOC.Statistica
                 My.Settings.STA_Margins = mPagina.Margins
                 My.Settings.STA_Landscape = mPagina.Landscape
-            Case enDOC.s_TOPVALUES
+            Case enDOC.TopValues
                 My.Settings.TOP_Margins = mPagina.Margins
                 My.Settings.TOP_Landscape = mPagina.Landscape
         End Select

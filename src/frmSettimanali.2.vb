@@ -346,17 +346,17 @@ Partial Public Class frmSettimanali
         With ImageCollection1
             .Clear()
             Select Case ModoControparte(Tipo, Me.Modo)
-                Case enModo.Dipendente
+                Case enModo.Dipendenti
                     .AddImage(My.Resources.img_QUADRATO_AZZURRO_SPENTO)
                     .AddImage(My.Resources.img_QUADRATO_AZZURRO)
-                Case enModo.CentroDiCosto
+                Case enModo.Center
                     .AddImage(My.Resources.img_QUADRATO_GIALLO_SPENTO)
                     .AddImage(My.Resources.img_QUADRATO_GIALLO)
-                Case enModo.VoceDiSpesa
+                Case enModo.Spese
                     .AddImage(My.Resources.img_QUADRATO_ROSSO)
-                Case enModo.VoceDiAssenza
+                Case enModo.Assenze
                     .AddImage(My.Resources.img_QUADRATO_VERDE)
-                Case enModo.VoceDiFornitura
+                Case enModo.Forniture
                     .AddImage(My.Resources.img_QUADRATO_ARANCIONE)
             End Select
         End With ''... ImpostaModo
@@ -364,7 +364,7 @@ Partial Public Class frmSettimanali
         ' The active or inactive filter applies only to employees and centres; the other item
         ' types always show everything.
         Select Case ModoControparte(Tipo, Me.Modo)
-            Case enModo.Dipendente, enModo.CentroDiCosto
+            Case enModo.Dipendenti, enModo.Center
                 ' Any saved value other than "Attivi" or "Inattivi" falls back to showing all.
                 Select Case OpzioniSETTIMANA.MostraAttivi
                     Case "Attivi"

@@ -56,7 +56,7 @@ Partial Public Class frmSettimanali
         ' Dipendente and Centro use the saved active/inactive choice; other modes always show all
         ' rows.
         Select Case ModoControparte(Tipo, Modo)
-            Case enModo.Dipendente, enModo.Centro
+            Case enModo.Dipendenti, enModo.Center
                 Select Case OpzioniSETTIMANA.MostraAttivi
                     Case "Attivi"
                         cmdMostraAttivi.PerformClick()
@@ -81,15 +81,15 @@ Partial Public Class frmSettimanali
     End Sub
     Private Sub AggiornaStatoComandi()
         Select Case ModoControparte(Tipo, Modo)
-            Case enModo.Dipendente
+            Case enModo.Dipendenti
                 colIDControparte.Caption = My.Resources.s_DIPENDENTI
-            Case enModo.Centro
+            Case enModo.Center
                 colIDControparte.Caption = My.Resources.s_CENTERS
-            Case enModo.Assenza
+            Case enModo.Assenze
                 colIDControparte.Caption = My.Resources.s_ASSENZE
-            Case enModo.Spesa
+            Case enModo.Spese
                 colIDControparte.Caption = My.Resources.s_SPESE
-            Case enModo.Fornitura
+            Case enModo.Forniture
                 colIDControparte.Caption = My.Resources.s_FORNITURE
         End Select
 
@@ -109,7 +109,7 @@ Partial Public Class frmSettimanali
         cmdOre3.Down = OpzioniSETTIMANA.Ore3
 
         Select Case ModoControparte(Tipo, Modo)
-            Case enModo.Dipendente, enModo.Centro
+            Case enModo.Dipendenti, enModo.Center
                 cmdMostra.Visibility = BarItemVisibility.Always
             Case Else
                 cmdMostra.Visibility = BarItemVisibility.Never

@@ -66,7 +66,7 @@ Public Class frmVoci
         Select Case Modo
             Case Enumeratori.enModo.Dipendenti
                 Me.Text &= " (" & My.Resources.s_DIPENDENTI & ")"
-                Me.Icon = Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_AZZURRO).GetHicon())
+                Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_AZZURRO).GetHicon())
                 ' Image indexes 0 and 1 match the Active and Inactive items of dxStato. Only the
                 ' two modes that show dxStato load them.
                 With ImageCollection1
@@ -77,7 +77,7 @@ Public Class frmVoci
 
             Case Enumeratori.enModo.Center
                 Me.Text &= " (" & My.Resources.s_CENTERS & ")"
-                Me.Icon = Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_GIALLO).GetHicon())
+                Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_GIALLO).GetHicon())
                 With ImageCollection1
                     .AddImage(My.Resources.img_QUADRATO_GIALLO)
                     .AddImage(My.Resources.img_QUADRATO_GIALLO_SPENTO)
@@ -85,13 +85,13 @@ Public Class frmVoci
 
             Case Enumeratori.enModo.Assenze
                 Me.Text &= " (" & My.Resources.s_VOCI_ASSENZA & ")"
-                Me.Icon = Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_ROSSO).GetHicon())
+                Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_ROSSO).GetHicon())
             Case Enumeratori.enModo.Spese
                 Me.Text &= " (" & My.Resources.s_VOCI_SPESA & ")"
-                Me.Icon = Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_VERDE).GetHicon())
+                Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_VERDE).GetHicon())
             Case Enumeratori.enModo.Forniture
                 Me.Text &= " (" & My.Resources.s_VOCI_FORNITURA & ")"
-                Me.Icon = Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_ARANCIONE).GetHicon())
+                Me.Icon = System.Drawing.Icon.FromHandle(New Bitmap(My.Resources.img_QUADRATO_ARANCIONE).GetHicon())
         End Select
 
 
