@@ -917,6 +917,18 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend ReadOnly Property s_Aggiungi() As String
+            Get
+                Return ResourceManager.GetString("s_Aggiungi", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property s_Modifica() As String
+            Get
+                Return ResourceManager.GetString("s_Modifica", resourceCulture)
+            End Get
+        End Property
+        
         Friend ReadOnly Property s_ANNO() As String
             Get
                 Return ResourceManager.GetString("s_ANNO", resourceCulture)
