@@ -904,6 +904,42 @@ Public Class Grafico
     End Function
 
     ''' <summary>
+    ''' Adds to Chart a series named NomeSerie with view tc. Its points come from CreaDataSource (DT
+    ''' for the master chart, dtDetail for the detail chart), each tagged with its DataRowView.
+    ''' </summary>
+    Private Sub CreaSerie(ByVal Chart As DevExpress.XtraCharts.ChartControl, ByVal NomeSerie As String, ByVal tc As DevExpress.XtraCharts.ViewType)
+
+        Dim s As New DevExpress.XtraCharts.Series(NomeSerie, tc)
+        Dim dv As DataView = CreaDataSource(NomeSerie, If(Chart Is ChartControl1, DT, dtDetail)).DefaultView
+
+        ' Sorting by value orders the points here. Otherwise CreaSeriePerSort orders the bar arguments.
+        If IM.Opzioni.Grafico.SortByValue Then dv.Sort = "Valore" & If(IM.Opzioni.Grafico.Crescente, "", " DESC")
+
+        For Each r As DataRowView In dv
+            Dim p As New DevExpress.XtraCharts.SeriesPoint(r("Argomento"), New Object() {r("Valore")})
+            p.Tag = r
+            s.Points.Add(p)
+        Next
+
+        s.Label.Visible = IM.Opzioni.Grafico.Valori
+
+        If tc = DevExpress.XtraCharts.ViewType.Bar Then
+            ColoraSerieTipoBarra(s)
+        Else
+            PointOptions(s)
+            ' The legend text carries the value after cosPercento, where Chart_CustomDrawSeriesPoint
+            ' finds the percentage.
+            s.LegendPointOptions.PointView = DevExpress.XtraCharts.PointView.ArgumentAndValues
+            s.LegendPointOptions.Separator = cosPercento
+            DirectCast(s.Label, DevExpress.XtraCharts.PieSeriesLabel).Position = LabelPosition()
+            DirectCast(s.View, DevExpress.XtraCharts.PieSeriesView).ExplodeMode = ExplodeMode(s)
+        End If
+
+        Chart.Series.Add(s)
+
+    End Sub
+
+    ''' <summary>
     ''' Adds an argument-only line series ahead of the others so that the X-axis order follows its
     ''' ascending or descending sort. Only a bar chart that is not sorted by value gets this series.
     ''' Its points carry no Tag, so clicks on them count as clicks on empty space.

@@ -278,7 +278,7 @@ Public Class frmCategorie
 
         ' Order matters: new categories are inserted first so that added or moved items can refer
         ' to them; item changes follow; deleted categories go last, once their items are gone.
-        If (Not UpdateTabella(MainTR, DTMaster, DataViewRowState.Added)) Then Result = False
+        If (Not UpdateTabella(MainTR, DTMaster, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)) Then Result = False
         If (Result) Then
             If (Not UpdateTabella(MainTR, DTDetail, DataViewRowState.Added Or DataViewRowState.Deleted Or DataViewRowState.ModifiedCurrent)) Then Result = False
         End If

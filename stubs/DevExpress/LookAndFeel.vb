@@ -46,6 +46,11 @@ Namespace DevExpress.LookAndFeel
 Public Class BaseLookAndFeelPainters
     Public Sub New()
     End Sub
+    Friend Sub New(color As Color)
+        GroupPanel = New ObjectPainter(0, color)
+        Border = New ObjectPainter(1, color)
+        Button = New ObjectPainter(2, color)
+    End Sub
     Public ReadOnly Property Border As ObjectPainter = New ObjectPainter()
     Public ReadOnly Property Button As ObjectPainter = New ObjectPainter()
     Public ReadOnly Property GroupPanel As ObjectPainter = New ObjectPainter()
@@ -67,12 +72,19 @@ Public Enum LookAndFeelStyle
 End Enum
 
 Public Class UserLookAndFeel
+    Friend SkinName As String
     Public Sub New()
     End Sub
-    Public ReadOnly Property Painter As BaseLookAndFeelPainters = New BaseLookAndFeelPainters()
+    ' Painters in the colour of the current skin.
+    Public ReadOnly Property Painter As BaseLookAndFeelPainters
+        Get
+            Return New BaseLookAndFeelPainters(SkinManager.Default.Skins.ColorOf(SkinName))
+        End Get
+    End Property
     Public Property Style As LookAndFeelStyle
     Public Property UseDefaultLookAndFeel As Boolean
     Public Sub SetSkinStyle(skinName As String)
+        Me.SkinName = skinName
     End Sub
 End Class
 

@@ -44,6 +44,7 @@ Imports System.Collections.Specialized
 Namespace DevExpress.Utils.Controls
 
 Public Enum ExpandButtonMode
+    [Default]
     Inverted
 End Enum
 

@@ -56,6 +56,9 @@ Public Class AppearanceObject
     Public ReadOnly Property Options As AppearanceOptions = New AppearanceOptions()
     Public ReadOnly Property TextOptions As TextOptions = New TextOptions()
     Public Sub DrawString(cache As GraphicsCache, text As String, bounds As Rectangle)
+        Using b As New SolidBrush(If(ForeColor.IsEmpty, Color.Black, ForeColor))
+            cache.Graphics.DrawString(text, If(Font, SystemFonts.DefaultFont), b, bounds)
+        End Using
     End Sub
 End Class
 
@@ -108,8 +111,10 @@ Public Class ImageCollection
     Public Property ImageStream As ImageCollectionStreamer
     Public ReadOnly Property Images As Images = New Images()
     Public Sub AddImage(image As Image)
+        Images.List.Add(image)
     End Sub
     Public Sub Clear()
+        Images.List.Clear()
     End Sub
     Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
@@ -123,11 +128,12 @@ Public Class ImageCollectionStreamer
 End Class
 
 Public Class Images
+    Friend ReadOnly List As New List(Of Image)
     Public Sub New()
     End Sub
     Default Public ReadOnly Property Item(index As Integer) As Image
         Get
-            Return Nothing
+            Return List(index)
         End Get
     End Property
 End Class

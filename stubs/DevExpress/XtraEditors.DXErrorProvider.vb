@@ -1,60 +1,51 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraEditors.DXErrorProvider): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraEditors.DXErrorProvider
 
+' Shows, beside each control of ContainerControl bound to DataSource, the error of its column in the current row.
 Public Class DXErrorProvider
     Inherits System.ComponentModel.Component
     Implements System.ComponentModel.ISupportInitialize
+    Private ReadOnly Provider As New ErrorProvider
+    Private mSource As Object
     Public Sub New(c As IContainer)
         If c IsNot Nothing Then c.Add(Me)
     End Sub
     Public Sub New()
     End Sub
     Public Property ContainerControl As ContainerControl
+
     Public Property DataSource As Object
+        Get
+            Return mSource
+        End Get
+        Set(value As Object)
+            mSource = value
+            Dim bs = TryCast(value, BindingSource)
+            If bs IsNot Nothing Then AddHandler bs.CurrentChanged, Sub() UpdateBinding()
+        End Set
+    End Property
+
     Public Sub UpdateBinding()
+        If ContainerControl Is Nothing Then Return
+        Dim row = TryCast(TryCast(mSource, BindingSource)?.Current, IDataErrorInfo)
+        Dim todo As New Stack(Of Control)({ContainerControl})
+        Do While todo.Count > 0
+            Dim c = todo.Pop()
+            For Each b As Binding In c.DataBindings
+                If b.DataSource Is mSource Then Provider.SetError(c, If(row Is Nothing, "", row(b.BindingMemberInfo.BindingField)))
+            Next
+            For Each k As Control In c.Controls
+                todo.Push(k)
+            Next
+        Loop
     End Sub
+
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then Provider.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
     Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit

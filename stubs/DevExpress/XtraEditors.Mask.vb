@@ -1,45 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraEditors.Mask): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
+Imports System.Globalization
+Imports System.Text.RegularExpressions
 
 Namespace DevExpress.XtraEditors.Mask
 
@@ -47,13 +8,28 @@ Public Enum AutoCompleteType
     None
 End Enum
 
+' A RegEx mask limits what can be typed: the text must stay a match (or the start of one) of EditMask.
 Public Class MaskProperties
-    Public Sub New()
-    End Sub
+    Private mType As MaskType, IsRegEx As Boolean
     Public Property AutoComplete As AutoCompleteType
     Public Property EditMask As String
-    Public Property MaskType As MaskType
     Public Property UseMaskAsDisplayFormat As Boolean
+    Public Property MaskType As MaskType
+        Get
+            Return mType
+        End Get
+        Set(value As MaskType)
+            mType = value
+            IsRegEx = value = MaskType.RegEx
+        End Set
+    End Property
+
+    ' \R. in the mask stands for the decimal separator of the current culture.
+    Friend Function Accepts(text As String) As Boolean
+        If Not IsRegEx OrElse String.IsNullOrEmpty(EditMask) Then Return True
+        Dim p = EditMask.Replace("\R.", Regex.Escape(CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
+        Return Regex.IsMatch(text, "^(?:" & p & ")$")
+    End Function
 End Class
 
 Public Enum MaskType

@@ -1,60 +1,22 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraEditors.ViewInfo): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
 Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraEditors.ViewInfo
 
+' Hit test of a ListBoxControl (from its GetViewInfo).
 Public Class BaseListBoxViewInfo
-    Public Sub New()
+    Private ReadOnly List As ListBox
+    Friend Sub New(list As ListBox)
+        Me.List = list
     End Sub
+    ' The item under a point of the list, or Nothing.
     Public Function GetItemInfoByPoint(p As Point) As ItemInfo
-        Return Nothing
+        Dim i = List.IndexFromPoint(p)
+        Return If(i < 0, Nothing, New ItemInfo With {.Index = i})
     End Function
-Public Class ItemInfo
-    Public Sub New()
-    End Sub
-    Public Property Index As Integer
-End Class
-
+    Public Class ItemInfo
+        Public Property Index As Integer
+    End Class
 End Class
 
 End Namespace

@@ -1,122 +1,133 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraGrid.Columns): only the members Calsano uses, written from its callers.
+Imports System.Collections.ObjectModel
 Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
 Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
 Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraGrid.Columns
 
 Public Enum FixedStyle
+    None
     Left
 End Enum
 
+' A column of a view: the field it shows (or an unbound value the program supplies), its header and
+' its editor. Changes that alter the layout ask the view to redraw.
 Public Class GridColumn
     Inherits System.ComponentModel.Component
-    Public Sub New()
-    End Sub
-    Public ReadOnly Property AppearanceHeader As AppearanceObject = New AppearanceObject()
+    Friend View As ColumnView
+    Private _cap As String, _vis As Boolean
+    Friend W As Integer = 75
+    Public ReadOnly Property AppearanceHeader As New AppearanceObject()
     Public Property Caption As String
+        Get
+            Return _cap
+        End Get
+        Set(value As String)
+            _cap = value : Touch()
+        End Set
+    End Property
     Public Property ColumnEdit As RepositoryItem
     Public Property FieldName As String
     Public Property Name As String
-    Public ReadOnly Property OptionsColumn As OptionsColumn = New OptionsColumn()
-    Public ReadOnly Property OptionsFilter As OptionsColumnFilter = New OptionsColumnFilter()
-    Public ReadOnly Property SummaryItem As GridColumnSummaryItem = New GridColumnSummaryItem()
-    Public Property UnboundType As UnboundColumnType
+    Public ReadOnly Property OptionsColumn As New OptionsColumn()
+    Public ReadOnly Property OptionsFilter As New OptionsColumnFilter()
+    Public ReadOnly Property SummaryItem As New GridColumnSummaryItem()
+    Public Property UnboundType As UnboundColumnType = UnboundColumnType.Bound
     Public Property Visible As Boolean
+        Get
+            Return _vis
+        End Get
+        Set(value As Boolean)
+            _vis = value : Touch()
+        End Set
+    End Property
     Public Property VisibleIndex As Integer
+        Get
+            Return If(_vis AndAlso View IsNot Nothing, View.VisibleCols().IndexOf(Me), -1)
+        End Get
+        Set(value As Integer)
+            Ord = value : Visible = value >= 0
+        End Set
+    End Property
+    Friend Ord As Integer = -1
     Public Property Width As Integer
+        Get
+            Return W
+        End Get
+        Set(value As Integer)
+            W = value : Touch()
+        End Set
+    End Property
+    Private Sub Touch()
+        If View IsNot Nothing Then View.Changed()
+    End Sub
     Public Sub BestFit()
+        Width = GetBestWidth()
     End Sub
     Public Function GetBestWidth() As Integer
-        Return Nothing
+        Return If(View Is Nothing, W, View.BestWidth(Me))
     End Function
     Public Sub Group()
+        If View IsNot Nothing Then View.SetGroup(Me)
     End Sub
 End Class
 
 Public Class GridColumnCollection
-    Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
-    Public Sub New()
+    Inherits Collection(Of GridColumn)
+    Private ReadOnly v As ColumnView
+    Friend Sub New(view As ColumnView)
+        v = view
     End Sub
     Public Sub AddRange(columns As GridColumn())
         For Each x In columns
             Add(x)
         Next
     End Sub
+    Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
+        item.View = v
+        MyBase.InsertItem(index, item)
+        v.Changed()
+    End Sub
 End Class
 
 Public Class GridColumnSortInfo
+    Friend ReadOnly Column As GridColumn
     Public Sub New(column As GridColumn, sortOrder As ColumnSortOrder)
-    End Sub
-    Public Sub New()
+        Me.Column = column
     End Sub
 End Class
 
 Public Class GridColumnSummaryItem
     Inherits DevExpress.XtraGrid.Columns.GridSummaryItem
-    Public Sub New()
-    End Sub
 End Class
 
+' A footer summary; only a column whose SummaryType was set shows one.
 Public Class GridSummaryItem
-    Public Sub New()
-    End Sub
+    Friend Used As Boolean
+    Private _t As SummaryItemType
     Public Property DisplayFormat As String
     Public Property SummaryType As SummaryItemType
+        Get
+            Return _t
+        End Get
+        Set(value As SummaryItemType)
+            _t = value : Used = True
+        End Set
+    End Property
 End Class
 
 Public Class OptionsColumn
-    Public Sub New()
-    End Sub
-    Public Property AllowEdit As Boolean
-    Public Property AllowFocus As Boolean
-    Public Property AllowSize As Boolean
+    Public Property AllowEdit As Boolean = True
+    Public Property AllowFocus As Boolean = True
+    Public Property AllowSize As Boolean = True
     Public Property FixedWidth As Boolean
-    Public Property ShowCaption As Boolean
+    Public Property ShowCaption As Boolean = True
 End Class
 
 Public Class OptionsColumnFilter
-    Public Sub New()
-    End Sub
-    Public Property AllowFilter As Boolean
+    Public Property AllowFilter As Boolean = True
 End Class
 
 End Namespace

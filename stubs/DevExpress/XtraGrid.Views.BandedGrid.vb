@@ -1,96 +1,112 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraGrid.Views.BandedGrid): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
+Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 
 Public Class BandedGridColumn
     Inherits DevExpress.XtraGrid.Columns.GridColumn
-    Public Sub New()
-    End Sub
+    ' Order inside the band (stable: equal values keep the band's order).
     Public Property ColVIndex As Integer
 End Class
 
+' A grid view whose columns sit under bands: the columns show band by band, and each band's caption
+' is painted across its columns above their headers. A band fixed to the left stays in view.
 Public Class BandedGridView
     Inherits DevExpress.XtraGrid.Views.Grid.GridView
+    Private Const BandH As Integer = 22
     Public Sub New()
+        Bands = New GridBandCollection(Me)
+        Grid.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        AddHandler Grid.CellPainting, AddressOf PaintHeader
+        AddHandler Grid.Paint, AddressOf PaintBands
     End Sub
-    Public ReadOnly Property Bands As GridBandCollection = New GridBandCollection()
+    Public ReadOnly Property Bands As GridBandCollection
+    Friend Overrides Function VisibleCols() As List(Of GridColumn)
+        Dim l As New List(Of GridColumn)
+        For Each b In Bands.Where(Function(x) x.Visible)
+            l.AddRange(b.Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.ColVIndex))
+        Next
+        Return l
+    End Function
+    Friend Overrides Sub Layout()
+        Grid.ColumnHeadersHeight = BandH + If(ColumnPanelRowHeight > 0, ColumnPanelRowHeight, BandH)
+        For Each dc As DataGridViewColumn In Grid.Columns
+            dc.Frozen = Bands.Any(Function(b) b.Fixed = FixedStyle.Left AndAlso b.Columns.Contains(dc.Tag))
+        Next
+    End Sub
+    Private Sub PaintHeader(sender As Object, e As DataGridViewCellPaintingEventArgs)
+        If e.RowIndex <> -1 OrElse e.ColumnIndex < 0 Then Return
+        e.PaintBackground(e.CellBounds, False)
+        Dim r = e.CellBounds
+        r.Y += BandH : r.Height -= BandH
+        TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue), e.CellStyle.Font, r, e.CellStyle.ForeColor,
+            TextFormatFlags.WordBreak Or TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+        e.Handled = True
+    End Sub
+    Private Sub PaintBands(sender As Object, e As PaintEventArgs)
+        If Not Grid.ColumnHeadersVisible Then Return
+        For Each b In Bands
+            Dim r = Rectangle.Empty
+            For Each dc As DataGridViewColumn In Grid.Columns
+                Dim cr = If(b.Columns.Contains(dc.Tag), Grid.GetColumnDisplayRectangle(dc.Index, True), Rectangle.Empty)
+                If cr.Width > 0 Then r = If(r.IsEmpty, cr, Rectangle.Union(r, cr))
+            Next
+            If r.IsEmpty Then Continue For
+            r.Height = BandH
+            e.Graphics.FillRectangle(SystemBrushes.Control, r)
+            e.Graphics.DrawRectangle(SystemPens.ControlDark, r.X, r.Y, r.Width - 1, r.Height - 1)
+            TextRenderer.DrawText(e.Graphics, b.Caption, Grid.Font, r, If(b.AppearanceHeader.ForeColor.IsEmpty, SystemColors.ControlText, b.AppearanceHeader.ForeColor),
+                TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+        Next
+    End Sub
 End Class
 
 Public Class GridBand
     Inherits System.ComponentModel.Component
-    Public Sub New()
-    End Sub
-    Public ReadOnly Property AppearanceHeader As AppearanceObject = New AppearanceObject()
+    Friend View As BandedGridView
+    Private _vis As Boolean = True
+    Public ReadOnly Property AppearanceHeader As New AppearanceObject()
     Public Property Caption As String
-    Public ReadOnly Property Columns As GridBandColumnCollection = New GridBandColumnCollection()
+    Public ReadOnly Property Columns As New GridBandColumnCollection()
     Public Property Fixed As FixedStyle
     Public Property Name As String
-    Public ReadOnly Property OptionsBand As OptionsBand = New OptionsBand()
+    Public ReadOnly Property OptionsBand As New OptionsBand()
     Public Property Visible As Boolean
+        Get
+            Return _vis
+        End Get
+        Set(value As Boolean)
+            _vis = value
+            If View IsNot Nothing Then View.Changed()
+        End Set
+    End Property
     Public Property Width As Integer
 End Class
 
 Public Class GridBandCollection
-    Inherits System.Collections.ObjectModel.Collection(Of GridBand)
-    Public Sub New()
+    Inherits Collection(Of GridBand)
+    Private ReadOnly v As BandedGridView
+    Friend Sub New(view As BandedGridView)
+        v = view
     End Sub
     Public Sub AddRange(bands As GridBand())
         For Each x In bands
             Add(x)
         Next
     End Sub
+    Protected Overrides Sub InsertItem(index As Integer, item As GridBand)
+        item.View = v
+        MyBase.InsertItem(index, item)
+    End Sub
 End Class
 
 Public Class GridBandColumnCollection
-    Inherits System.Collections.ObjectModel.Collection(Of BandedGridColumn)
-    Public Sub New()
-    End Sub
+    Inherits Collection(Of BandedGridColumn)
 End Class
 
 Public Class OptionsBand
-    Public Sub New()
-    End Sub
     Public Property FixedWidth As Boolean
 End Class
 

@@ -1,56 +1,161 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraPrinting.Control): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
-Imports System.Collections.Specialized
+Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.XtraPrinting.Control
 
+' The preview surface: the printing system's pages side by side, zoomed and scrolled; ExecCommand runs the preview commands.
 Public Class PrintControl
-    Inherits System.Windows.Forms.Control
+    Inherits System.Windows.Forms.ScrollableControl
+    Private Const Gap = 12
+    Private mPs As PrintingSystem
+    Friend Zoom As Single = 1, Cols As Integer = 1, Cur As Integer
+    Friend Event Changed As EventHandler
+
     Public Sub New()
+        AutoScroll = True
+        DoubleBuffered = True
+        ResizeRedraw = True
     End Sub
     Public Property IsMetric As Boolean
-    Public Property PrintingSystem As PrintingSystem
     Public Property ShowPageMargins As Boolean
+    Public Property PrintingSystem As PrintingSystem
+        Get
+            Return mPs
+        End Get
+        Set(value As PrintingSystem)
+            mPs = value
+            Cur = 0
+            Relayout()
+        End Set
+    End Property
+
+    Friend ReadOnly Property Count As Integer
+        Get
+            Return If(mPs Is Nothing, 0, mPs.Document.Pages.Count)
+        End Get
+    End Property
+
+    Private Function PageSize() As Size
+        Dim s = If(mPs Is Nothing, New Size(850, 1100), mPs.PageSettings.Size)
+        Return New Size(CInt(s.Width * Zoom), CInt(s.Height * Zoom))
+    End Function
+
+    Private Sub Relayout()
+        Dim s = PageSize()
+        AutoScrollMinSize = New Size(Cols * (s.Width + Gap) + Gap, ((Count + Cols - 1) \ Cols) * (s.Height + Gap) + Gap)
+        Invalidate()
+        RaiseEvent Changed(Me, EventArgs.Empty)
+    End Sub
+
+    Private Function PageRect(i As Integer) As Rectangle
+        Dim s = PageSize(), x0 = Math.Max(0, (ClientSize.Width - AutoScrollMinSize.Width) \ 2)
+        Return New Rectangle(AutoScrollPosition.X + x0 + Gap + (i Mod Cols) * (s.Width + Gap), AutoScrollPosition.Y + Gap + (i \ Cols) * (s.Height + Gap), s.Width, s.Height)
+    End Function
+
+    Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        Dim g = e.Graphics
+        g.Clear(Color.DarkGray)
+        For i = 0 To Count - 1
+            Dim r = PageRect(i)
+            If Not r.IntersectsWith(e.ClipRectangle) Then Continue For
+            g.FillRectangle(Brushes.White, r)
+            g.DrawRectangle(If(i = Cur, Pens.Orange, Pens.Black), r)
+            Dim st = g.Save()
+            g.TranslateTransform(r.X, r.Y)
+            g.ScaleTransform(Zoom, Zoom)
+            PrintingSystem.Render(g, mPs.Document.Pages(i))
+            g.Restore(st)
+        Next
+    End Sub
+
+    Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+        Focus()
+        For i = 0 To Count - 1
+            If PageRect(i).Contains(e.Location) Then Cur = i : Relayout()
+        Next
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Private Sub ShowPage(i As Integer)
+        Cur = Math.Max(0, Math.Min(i, Count - 1))
+        AutoScrollPosition = New Point(-AutoScrollPosition.X, (Cur \ Cols) * (PageSize().Height + Gap))
+        Relayout()
+    End Sub
+
+    Private Sub SetZoom(z As Single)
+        Zoom = Math.Max(0.1F, Math.Min(5, z))
+        Relayout()
+    End Sub
+
+    ' The zoom that shows c pages across and r down (r = 0: across only).
+    Private Function FitZoom(c As Integer, r As Integer) As Single
+        Dim s = If(mPs Is Nothing, New Size(850, 1100), mPs.PageSettings.Size), w = (ClientSize.Width - Gap * (c + 1) - 20) / (c * s.Width)
+        Return If(r = 0, w, Math.Min(w, (ClientSize.Height - Gap * (r + 1)) / (r * s.Height)))
+    End Function
+
+    ' A drop-down list at the mouse, as the ribbon's drop-down buttons show.
+    Private Sub Pick(texts As IEnumerable(Of String), act As Action(Of Integer))
+        Dim m As New ContextMenuStrip(), i = 0
+        For Each t In texts
+            Dim k = i
+            m.Items.Add(t, Nothing, Sub() act(k))
+            i += 1
+        Next
+        m.Show(Cursor.Position)
+    End Sub
+
+    Private Sub SetPage(m As Margins, landscape As Boolean, paper As PaperSize)
+        mPs.PageSettings.Margins = m
+        mPs.PageSettings.Landscape = landscape
+        mPs.PageSettings.Paper = paper
+        mPs.Changed()
+        ShowPage(Cur)
+    End Sub
+
     Public Sub ExecCommand(command As PrintingSystemCommand)
+        If mPs Is Nothing Then Return
+        Dim p = mPs.PageSettings
+        Select Case command
+            Case PrintingSystemCommand.Print : mPs.PrintDlg()
+            Case PrintingSystemCommand.PrintDirect : mPs.PrintDoc().Print()
+            Case PrintingSystemCommand.PageSetup
+                Dim s As New PageSettings With {.Margins = CType(p.Margins.Clone(), Margins), .Landscape = p.Landscape, .PaperSize = p.Paper}
+                If New PageSetupDialog With {.PageSettings = s, .EnableMetric = True}.ShowDialog() = DialogResult.OK Then SetPage(s.Margins, s.Landscape, s.PaperSize)
+            Case PrintingSystemCommand.PageMargins
+                Pick({"Normal", "Narrow", "Wide", "Custom Margins..."}, Sub(i)
+                                                                         If i = 3 Then ExecCommand(PrintingSystemCommand.PageSetup) Else SetPage({New Margins(100, 100, 100, 100), New Margins(50, 50, 50, 50), New Margins(200, 200, 100, 100)}(i), p.Landscape, p.Paper)
+                                                                     End Sub)
+            Case PrintingSystemCommand.PageOrientation
+                Pick({"Portrait", "Landscape"}, Sub(i) SetPage(p.Margins, i = 1, p.Paper))
+            Case PrintingSystemCommand.PaperSize
+                Dim sizes = New PrinterSettings().PaperSizes.Cast(Of PaperSize).ToList()
+                Pick(sizes.Select(Function(z) z.PaperName), Sub(i) SetPage(p.Margins, p.Landscape, sizes(i)))
+            Case PrintingSystemCommand.ShowFirstPage : ShowPage(0)
+            Case PrintingSystemCommand.ShowPrevPage : ShowPage(Cur - 1)
+            Case PrintingSystemCommand.ShowNextPage : ShowPage(Cur + 1)
+            Case PrintingSystemCommand.ShowLastPage : ShowPage(Count - 1)
+            Case PrintingSystemCommand.ZoomIn : SetZoom(Zoom * 1.25F)
+            Case PrintingSystemCommand.ZoomOut : SetZoom(Zoom / 1.25F)
+            Case PrintingSystemCommand.Magnifier : SetZoom(If(Zoom = 1, FitZoom(1, 1), 1))
+            Case PrintingSystemCommand.Zoom
+                Dim z = {5, 2, 1.5, 1, 0.75, 0.5, 0.25, 0.1}
+                Pick(z.Select(Function(x) x * 100 & "%").Concat({"Page Width", "Whole Page"}), Sub(i) SetZoom(If(i < z.Length, z(i), FitZoom(1, If(i = z.Length, 0, 1)))))
+            Case PrintingSystemCommand.MultiplePages
+                Pick({"1 Page", "2 Pages", "4 Pages", "6 Pages", "9 Pages"}, Sub(i)
+                                                                             Cols = {1, 2, 2, 3, 3}(i)
+                                                                             SetZoom(FitZoom(Cols, {1, 1, 2, 2, 3}(i)))
+                                                                             ShowPage(Cur)
+                                                                         End Sub)
+            Case PrintingSystemCommand.ExportFile, PrintingSystemCommand.SendFile
+                Dim send = command = PrintingSystemCommand.SendFile
+                Dim f = {"Pdf", "Htm", "Mht", "Rtf", "Xls", "Csv", "Txt", "Graphic"}.Where(Function(x) Not send OrElse x <> "Htm").ToList()
+                Pick(f.Select(Function(x) If(x = "Graphic", "Image", If(x = "Xls", "Excel", If(x = "Htm", "HTML", x.ToUpper()))) & " File"),
+                     Sub(i) ExecCommand(CType([Enum].Parse(GetType(PrintingSystemCommand), If(send, "Send", "Export") & f(i)), PrintingSystemCommand)))
+            Case PrintingSystemCommand.ClosePreview : FindForm()?.Close()
+            Case Else
+                If command.ToString().StartsWith("Export") OrElse command.ToString().StartsWith("Send") Then Exporter.Export(mPs, command)
+        End Select
     End Sub
 End Class
 

@@ -1,67 +1,34 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraPrinting.Preview): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
 Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
 Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraPrinting.Preview
 
+' A preview ribbon button: setting ContextSpecifier to the controller makes a click run Command on its PrintControl.
 Public Class PrintPreviewBarItem
     Inherits DevExpress.XtraBars.BarButtonItem
-    Public Sub New()
-    End Sub
+    Private mContext As Object
     Public Property Command As PrintingSystemCommand
     Public Property ContextSpecifier As Object
+        Get
+            Return mContext
+        End Get
+        Set(value As Object)
+            mContext = value
+            Dim c = TryCast(value, PrintRibbonController)
+            If c IsNot Nothing Then c.Items.Add(Me)
+        End Set
+    End Property
 End Class
 
 Public Class PrintPreviewRibbonPage
     Inherits DevExpress.XtraBars.Ribbon.RibbonPage
-    Public Sub New()
-    End Sub
     Public Property ContextSpecifier As Object
 End Class
 
 Public Class PrintPreviewRibbonPageGroup
     Inherits DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Public Sub New()
-    End Sub
     Public Property ContextSpecifier As Object
     Public Property Kind As PrintPreviewRibbonPageGroupKind
 End Class
@@ -76,24 +43,53 @@ Public Enum PrintPreviewRibbonPageGroupKind
     Zoom
 End Enum
 
+' A status bar text the controller keeps up to date: Type "CurrentPageNo", "TotalPageNo" or "ZoomFactor".
 Public Class PrintPreviewStaticItem
     Inherits DevExpress.XtraBars.BarStaticItem
-    Public Sub New()
-    End Sub
     Public Property Type As String
 End Class
 
+' Binds the preview ribbon's buttons and status bar to the PrintControl.
 Public Class PrintRibbonController
     Inherits System.ComponentModel.Component
     Implements System.ComponentModel.ISupportInitialize
-    Public Sub New()
-    End Sub
-    Public Property PrintControl As PrintControl
+    Friend ReadOnly Items As New List(Of PrintPreviewBarItem)
+    Private mControl As PrintControl
     Public Property RibbonControl As RibbonControl
     Public Property RibbonStatusBar As RibbonStatusBar
+    Public Property PrintControl As PrintControl
+        Get
+            Return mControl
+        End Get
+        Set(value As PrintControl)
+            mControl = value
+            AddHandler value.Changed, AddressOf ShowStatus
+        End Set
+    End Property
+
     Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
+
     Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        For Each it In Items
+            Dim cmd = it
+            it.Enabled = True
+            AddHandler it.ItemClick, Sub(s, e) mControl?.ExecCommand(cmd.Command)
+        Next
+        ShowStatus(Nothing, Nothing)
+    End Sub
+
+    Private Sub ShowStatus(sender As Object, e As EventArgs)
+        If RibbonStatusBar Is Nothing OrElse mControl Is Nothing Then Return
+        For Each x In RibbonStatusBar.ItemLinks
+            Dim s = TryCast(x.Item, PrintPreviewStaticItem)
+            If s Is Nothing Then Continue For
+            Select Case s.Type
+                Case "CurrentPageNo" : s.Caption = "Current Page: " & If(mControl.Count = 0, "none", CStr(mControl.Cur + 1))
+                Case "TotalPageNo" : s.Caption = "Total Pages: " & mControl.Count
+                Case "ZoomFactor" : s.Caption = "Zoom Factor: " & CInt(mControl.Zoom * 100) & "%"
+            End Select
+        Next
     End Sub
 End Class
 

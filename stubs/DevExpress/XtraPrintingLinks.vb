@@ -1,58 +1,36 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraPrintingLinks): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Printing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
-Imports System.Collections.Specialized
+Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.XtraPrintingLinks
 
+' The links' controls one after the other, with the header and footer, on pages of the given paper, margins and orientation.
 Public Class CompositeLink
     Inherits DevExpress.XtraPrinting.LinkBase
-    Public Sub New()
-    End Sub
     Public Property Landscape As Boolean
     Public ReadOnly Property Links As LinkCollection = New LinkCollection()
-    Public Property Margins As Margins
-    Public Property PageHeaderFooter As Object
-    Public Property PaperKind As PaperKind
+    Public Property Margins As New Margins()
+    Public Property PageHeaderFooter As Object = New PageHeaderFooter()
+    Public Property PaperKind As PaperKind = PaperKind.Letter
+
+    ' Builds the document of the printing system this link was added to, on the controls' thread (the program calls
+    ' this from a worker thread, and drawing is not safe from two threads at once).
     Public Sub CreateDocument()
+        Dim c = Links.OfType(Of PrintableComponentLink).Select(Function(l) CType(l.Component, System.Windows.Forms.Control)).FirstOrDefault(Function(x) x.InvokeRequired)
+        If c IsNot Nothing Then c.Invoke(New MethodInvoker(AddressOf Build)) Else Build()
+    End Sub
+
+    Private Sub Build()
+        Dim d = PS.Document, hf = CType(PageHeaderFooter, PageHeaderFooter)
+        d.Blocks = Links.OfType(Of PrintableComponentLink).Select(Function(l) l.Capture()).ToList()
+        d.Head = hf.Header
+        d.Foot = hf.Footer
+        With PS.PageSettings
+            .Margins = CType(Margins.Clone(), Margins)
+            .Landscape = Landscape
+            .Paper = XtraPageSettings.FindPaper(PaperKind)
+        End With
+        PS.Paginate()
     End Sub
 End Class
 

@@ -1,81 +1,51 @@
 ' Stand-in for the DevExpress WinForms suite (namespace DevExpress.XtraScheduler.Printing): only the members Calsano uses, written from its callers.
-Imports DevExpress.Data
-Imports DevExpress.LookAndFeel
-Imports DevExpress.Skins
-Imports DevExpress.UserSkins
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Controls
-Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Menu
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Docking
-Imports DevExpress.XtraBars.Ribbon
-Imports DevExpress.XtraCharts
-Imports DevExpress.XtraCharts.Printing
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors.DXErrorProvider
-Imports DevExpress.XtraEditors.Mask
-Imports DevExpress.XtraEditors.Repository
-Imports DevExpress.XtraEditors.ViewInfo
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Drawing
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraNavBar
-Imports DevExpress.XtraPivotGrid
-Imports DevExpress.XtraPivotGrid.ViewInfo
-Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraPrinting.Control
-Imports DevExpress.XtraPrinting.Preview
-Imports DevExpress.XtraPrintingLinks
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraTab
-Imports DevExpress.XtraTab.ViewInfo
-Imports DevExpress.XtraTabbedMdi
-Imports System.Drawing.Drawing2D
+' The styles only keep their settings: the printed calendar is the control as it shows.
 Imports System.Drawing.Printing
-Imports System.Collections.Specialized
 
 Namespace DevExpress.XtraScheduler.Printing
 
 Public Class CalendarDetailsPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
 End Class
 
 Public Class DailyPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
     Public Property CalendarHeaderVisible As Boolean
     Public ReadOnly Property PrintTime As TimeOfDayInterval = New TimeOfDayInterval()
+    Public Overrides Function Clone() As SchedulerPrintStyle
+        Dim c = CType(MyBase.Clone(), DailyPrintStyle)
+        c._PrintTime = New TimeOfDayInterval With {.Start = PrintTime.Start, .End = PrintTime.End}
+        Return c
+    End Function
 End Class
 
 Public Class MemoPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
 End Class
 
 Public Class MonthlyPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
 End Class
 
 Public Class SchedulerPrintStyle
-    Public Sub New()
-    End Sub
+    Private mPage As PageSettings
     Public Property PageSettings As PageSettings
+        Get
+            If mPage Is Nothing Then mPage = New PageSettings()
+            Return mPage
+        End Get
+        Set(value As PageSettings)
+            mPage = value
+        End Set
+    End Property
     Public ReadOnly Property ResourceOptions As SchedulerPrintStyleResourceOptions = New SchedulerPrintStyleResourceOptions()
-    Public Function Clone() As SchedulerPrintStyle
-        Return Nothing
+
+    ' A copy whose option objects are its own.
+    Public Overridable Function Clone() As SchedulerPrintStyle
+        Dim c = CType(MemberwiseClone(), SchedulerPrintStyle)
+        c._ResourceOptions = New SchedulerPrintStyleResourceOptions With {.PrintAllResourcesOnOnePage = ResourceOptions.PrintAllResourcesOnOnePage, .ResourcesPerPage = ResourceOptions.ResourcesPerPage}
+        If mPage IsNot Nothing Then c.mPage = CType(mPage.Clone(), PageSettings)
+        Return c
     End Function
 End Class
 
@@ -86,22 +56,16 @@ Public Enum SchedulerPrintStyleKind
 End Enum
 
 Public Class SchedulerPrintStyleResourceOptions
-    Public Sub New()
-    End Sub
     Public Property PrintAllResourcesOnOnePage As Boolean
     Public Property ResourcesPerPage As Integer
 End Class
 
 Public Class TriFoldPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
 End Class
 
 Public Class WeeklyPrintStyle
     Inherits DevExpress.XtraScheduler.Printing.SchedulerPrintStyle
-    Public Sub New()
-    End Sub
 End Class
 
 End Namespace

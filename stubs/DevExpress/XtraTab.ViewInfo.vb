@@ -50,6 +50,7 @@ Public Class BaseTabHitInfo
 End Class
 
 Public Enum XtraTabHitTest
+    None
     PageHeader
 End Enum
 
