@@ -10,7 +10,7 @@ Public Class frmWait
         If Livello > 1 Then Exit Sub
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Me.Show()
-        ' The caller keeps the UI thread busy, so the window is painted at once.
+        ' The caller keeps the UI thread busy; one pass of the message loop maps and paints the window.
         Application.DoEvents()
         Me.Refresh()
     End Sub

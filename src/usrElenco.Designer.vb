@@ -74,19 +74,19 @@ Partial Class usrElenco
         '
         'cmdRaggruppa
         '
-        Me.cmdRaggruppa.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.cmdRaggruppa.Image = Global.Calsano.My.Resources.Resources.img_RAGGRUPPA
         Me.cmdRaggruppa.Name = "cmdRaggruppa"
-        Me.cmdRaggruppa.Size = New System.Drawing.Size(23, 22)
-        Me.cmdRaggruppa.Text = "Group by Category"
+        Me.cmdRaggruppa.Size = New System.Drawing.Size(56, 22)
+        Me.cmdRaggruppa.Text = "Group"
+        Me.cmdRaggruppa.ToolTipText = "Group by category"
         '
         'cmdCommenti
         '
-        Me.cmdCommenti.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.cmdCommenti.Image = Global.Calsano.My.Resources.Resources.img_MOSTRA_COMMENTI
         Me.cmdCommenti.Name = "cmdCommenti"
-        Me.cmdCommenti.Size = New System.Drawing.Size(23, 22)
-        Me.cmdCommenti.Text = "Show Comments"
+        Me.cmdCommenti.Size = New System.Drawing.Size(80, 22)
+        Me.cmdCommenti.Text = "Comments"
+        Me.cmdCommenti.ToolTipText = "Show comments"
         '
         'GridControl1
         '

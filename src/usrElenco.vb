@@ -15,6 +15,10 @@ Public Class usrElenco
     ''' Where the left button went down; Empty when no drag can start.
     ''' </summary>
     Private PuntoDrag As Point = Point.Empty
+    ''' <summary>
+    ''' The IDs selected when the left button went down.
+    ''' </summary>
+    Private SelezionePremuta As ArrayList
 
     ''' <summary>
     ''' Binds the list to Com.dtVoci(Modo) once the tables of the open file are loaded.
@@ -94,6 +98,8 @@ Public Class usrElenco
 
     Private Sub GridControl1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridControl1.MouseDown
         PuntoDrag = IIf(e.Button = Windows.Forms.MouseButtons.Left, e.Location, Point.Empty)
+        ' The grid then narrows a multiple selection to the pressed row, so the selection is kept here.
+        SelezionePremuta = DatiDragDrop().Elementi
     End Sub
 
     Private Sub GridControl1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridControl1.MouseMove
@@ -103,6 +109,8 @@ Public Class usrElenco
         If Area.Contains(e.Location) Then Exit Sub
         PuntoDrag = Point.Empty
         Dim Dati As Strutture.strDatiDragDrop = DatiDragDrop()
+        ' Pressing on a row of a multiple selection drags the whole selection.
+        If Dati.Elementi.Count = 1 AndAlso SelezionePremuta.Contains(Dati.Elementi(0)) Then Dati = New Strutture.strDatiDragDrop(FM.Handle, Modo, SelezionePremuta)
         If Dati.Elementi.Count > 0 Then GridControl1.DoDragDrop(New DataObject(Dati), DragDropEffects.Copy)
     End Sub
 
