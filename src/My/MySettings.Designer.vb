@@ -341,7 +341,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100, 100, 100")>  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.Xml),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<Margins><Left>100</Left><Right>100</Right><Top>100</Top><Bottom>100</Bottom></Margins>")>  _
         Public Property CAL_Margins() As Global.System.Drawing.Printing.Margins
             Get
                 Return CType(Me("CAL_Margins"),Global.System.Drawing.Printing.Margins)
@@ -353,7 +354,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100, 100, 100")>  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.Xml),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<Margins><Left>100</Left><Right>100</Right><Top>100</Top><Bottom>100</Bottom></Margins>")>  _
         Public Property CON_Margins() As Global.System.Drawing.Printing.Margins
             Get
                 Return CType(Me("CON_Margins"),Global.System.Drawing.Printing.Margins)
@@ -365,7 +367,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100, 100, 100")>  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.Xml),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<Margins><Left>100</Left><Right>100</Right><Top>100</Top><Bottom>100</Bottom></Margins>")>  _
         Public Property GRA_Margins() As Global.System.Drawing.Printing.Margins
             Get
                 Return CType(Me("GRA_Margins"),Global.System.Drawing.Printing.Margins)
@@ -377,7 +380,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100, 100, 100")>  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.Xml),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<Margins><Left>100</Left><Right>100</Right><Top>100</Top><Bottom>100</Bottom></Margins>")>  _
         Public Property STA_Margins() As Global.System.Drawing.Printing.Margins
             Get
                 Return CType(Me("STA_Margins"),Global.System.Drawing.Printing.Margins)
@@ -389,7 +393,8 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100, 100, 100")>  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.Xml),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("<Margins><Left>100</Left><Right>100</Right><Top>100</Top><Bottom>100</Bottom></Margins>")>  _
         Public Property TOP_Margins() As Global.System.Drawing.Printing.Margins
             Get
                 Return CType(Me("TOP_Margins"),Global.System.Drawing.Printing.Margins)

@@ -51,7 +51,7 @@ Public Class RepositoryItem
         RaiseEvent ParseEditValue(sender, e)
     End Sub
 
-    Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+    Public Overridable Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
     Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
     End Sub
@@ -97,8 +97,14 @@ Public Class RepositoryItemButtonEdit
     Public ReadOnly Property Buttons As New EditorButtonCollection()
     Public Event ButtonClick As ButtonPressedEventHandler
     Public Event ButtonPressed As ButtonPressedEventHandler
+    ' A new item has one button (the drop-down button of a popup editor); the designer
+    ' lists every button itself, after BeginInit.
     Public Sub New()
+        Buttons.Add(New EditorButton(If(TypeOf Me Is RepositoryItemPopupBase, ButtonPredefines.Combo, ButtonPredefines.Ellipsis)))
         AddHandler Buttons.CollectionChanged, Sub() Touch()
+    End Sub
+    Public Overrides Sub BeginInit()
+        Buttons.Clear()
     End Sub
     Public Property TextEditStyle As TextEditStyles
         Get

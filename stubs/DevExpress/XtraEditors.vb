@@ -70,6 +70,12 @@ Public Class BaseEdit
         SetStyle(ControlStyles.Selectable, False) ' focus goes to the inner control
     End Sub
 
+    Protected Overrides ReadOnly Property DefaultSize As Size
+        Get
+            Return New Size(100, 20)
+        End Get
+    End Property
+
     Friend Overridable Function NewItem() As RepositoryItem
         Return New RepositoryItem
     End Function
@@ -187,7 +193,6 @@ Public Class TextEdit
 
     Private Sub Edit(active As Boolean)
         Editing = active
-        Sync()
         ShowValue()
     End Sub
 
@@ -272,10 +277,10 @@ Public Class ButtonEdit
             c.Dispose()
         Next
         Shown.Clear()
-        ' Docked right (or left) from the outside in, so the buttons keep their order.
-        For i = Properties.Buttons.Count - 1 To 0 Step -1
-            Dim b = Properties.Buttons(i)
-            If b.Visible AndAlso b.Kind <> ButtonPredefines.Separator Then AddButtons(b)
+        ' The control added last docks outermost; buttons show in collection order on both sides.
+        Dim bs = Properties.Buttons.Where(Function(x) x.Visible AndAlso x.Kind <> ButtonPredefines.Separator).ToList()
+        For Each b In bs.Where(Function(x) Not x.IsLeft).Concat(bs.Where(Function(x) x.IsLeft).Reverse())
+            AddButtons(b)
         Next
         Box.BringToFront()
     End Sub
@@ -330,8 +335,8 @@ Public Class SpinEdit
         If b.Kind <> ButtonPredefines.Ellipsis Then
             MyBase.AddButtons(b)
         Else
-            AddButton(b, ChrW(&H25BC), Sub() Spin(False))
             AddButton(b, ChrW(&H25B2), Sub() Spin(True))
+            AddButton(b, ChrW(&H25BC), Sub() Spin(False))
         End If
     End Sub
 
@@ -396,7 +401,7 @@ Public Class PopupBaseEdit
         For i = 0 To ts.Count - 1
             If String.Equals(ts(i), t, StringComparison.CurrentCultureIgnoreCase) Then Return vs(i)
         Next
-        Return If(TypeOf Me Is ComboBoxEdit AndAlso Not TypeOf Me Is ImageComboBoxEdit, t, EditValue)
+        Return If(TypeOf Me Is ComboBoxEdit, t, EditValue)
     End Function
 
     Friend Overrides Function Spin(up As Boolean) As Boolean
@@ -899,6 +904,11 @@ Public Class LabelControl
 
     Protected Overrides Sub OnTextChanged(e As EventArgs)
         MyBase.OnTextChanged(e)
+        FitHeight()
+    End Sub
+
+    Protected Overrides Sub OnFontChanged(e As EventArgs)
+        MyBase.OnFontChanged(e)
         FitHeight()
     End Sub
 
