@@ -142,16 +142,21 @@ Public Class ChartControl
         End If
         ' Axes: value scale at the left, argument labels (custom labels where given) at the bottom.
         Dim xl = TryCast(Diagram, XYDiagram)?.AxisX, lf = If(xl?.Label.Font, Font), mx = Math.Max(vals.Max(), 0), mn = Math.Min(vals.Min(), 0)
-        If mx = mn Then mx = mn + 1
+        ' Round value steps (1, 2, 5 times a power of ten), five or so of them.
+        Dim stp0 = Math.Pow(10, Math.Floor(Math.Log10(Math.Max(mx - mn, 0.0001) / 5))), vs = {1, 2, 5, 10}.Select(Function(k) k * stp0).First(Function(k) k * 5 >= mx - mn)
+        mx = Math.Ceiling(mx / vs) * vs : mn = Math.Floor(mn / vs) * vs
+        If mx = mn Then mx = mn + vs
         Dim texts = args.Select(Function(a) If(xl?.CustomLabels.FirstOrDefault(Function(c) CStr(c.AxisValue) = a)?.Name, a)).ToList()
         Dim ang = If(xl Is Nothing, 0, xl.Label.Angle), rad = Math.Abs(ang) * Math.PI / 180, th = lf.GetHeight(g)
         Dim lh = CSng(Math.Min(texts.Max(Function(t) g.MeasureString(t, lf).Width) * Math.Sin(rad) + th * Math.Cos(rad), area.Height / 3))
         Dim yw = Math.Max(g.MeasureString(mx.ToString("0.##"), Font).Width, g.MeasureString(mn.ToString("0.##"), Font).Width) + 4
+        ' Room at the left for the first argument's label as well.
+        yw = CSng(Math.Max(yw, g.MeasureString(texts(0), lf).Width * If(ang = 0, 0.5, Math.Cos(rad)) - (area.Width - yw) / args.Count / 2))
         Dim pl As New RectangleF(area.X + yw, area.Y + 16, area.Width - yw, area.Height - lh - 22)
         If pl.Width < 10 OrElse pl.Height < 10 Then Return
         Dim Y = Function(q As Double) CSng(pl.Bottom - (q - mn) / (mx - mn) * pl.Height)
-        For i = 0 To 5
-            Dim v = mn + (mx - mn) * i / 5
+        For i = 0 To CInt((mx - mn) / vs)
+            Dim v = mn + vs * i
             g.DrawLine(Pens.Gainsboro, pl.X, Y(v), pl.Right, Y(v))
             g.DrawString(v.ToString("0.##"), Font, Brushes.DimGray, New RectangleF(area.X, Y(v) - 7, yw - 2, 14), New StringFormat With {.Alignment = StringAlignment.Far})
         Next

@@ -151,7 +151,16 @@ Public Class PivotGridControl
         Public R As DataRowView, RK, CK As Object()
     End Class
 
-    Friend WithEvents G As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .VirtualMode = True, .AllowUserToAddRows = False,
+    ' The table leaves a right click to the pivot grid's handlers (which move focus and selection themselves).
+    Friend Class Grid
+        Inherits DataGridView
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If e.Button <> MouseButtons.Right Then MyBase.OnMouseDown(e)
+            CType(Parent, PivotGridControl).OnMouseDown(e)
+        End Sub
+    End Class
+
+    Friend WithEvents G As New Grid With {.Dock = DockStyle.Fill, .ReadOnly = True, .VirtualMode = True, .AllowUserToAddRows = False,
         .AllowUserToDeleteRows = False, .AllowUserToResizeRows = False, .RowHeadersVisible = False, .BackgroundColor = Color.White}
     Friend RF, CF, DF As New List(Of PivotGridField), CL As New List(Of Line)
     Private RL As New List(Of Line), Src As New List(Of Rec), Txt(-1, -1) As String, Hd(-1, -1) As PivotFieldValueEventArgs
@@ -362,7 +371,8 @@ Public Class PivotGridControl
         For Each c In CL
             Dim t = String.Join(vbLf, Enumerable.Range(0, Math.Max(c.P.Length, 1)).Select(Function(j) FieldText(If(m = 0, Nothing, CF(j)), c.P, If(c.P.Length = 0, -1, j), c.T AndAlso j = c.P.Length - 1, False)))
             For Each f In DF
-                cols.Add(New DataGridViewTextBoxColumn With {.HeaderText = If(m = 0, "", t & vbLf) & f.Text, .Width = 80})
+                Dim h = If(m = 0, "", t & vbLf) & f.Text
+                cols.Add(New DataGridViewTextBoxColumn With {.HeaderText = h, .Width = Math.Max(80, h.Split(vbLf).Max(Function(l) TextRenderer.MeasureText(l, G.Font).Width) + 8)})
                 cols.Last.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             Next
         Next
@@ -370,7 +380,7 @@ Public Class PivotGridControl
             c.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
         G.Columns.AddRange(cols.ToArray())
-        G.ColumnHeadersHeight = (m + 2) * (G.Font.Height + 2) + 4
+        G.ColumnHeadersHeight = (m + 1) * (G.Font.Height + 2) + 8
         If cols.Count > 0 Then G.RowCount = RL.Count
     End Sub
 
@@ -392,7 +402,7 @@ Public Class PivotGridControl
 
     Private Function Img(v As PivotFieldValueEventArgs) As Image
         Dim c = TryCast(ValueImages, ImageCollection)
-        Return If(c IsNot Nothing AndAlso v.Img >= 0 AndAlso v.MinIndex = v.MaxIndex, c.Images(v.Img), Nothing)
+        Return If(c IsNot Nothing AndAlso v.Img >= 0, c.Images(v.Img), Nothing)
     End Function
 
     Private Sub G_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles G.CellPainting
@@ -405,9 +415,6 @@ Public Class PivotGridControl
     End Sub
 
     ' The table's mouse events are the control's (same coordinates: the table fills it).
-    Private Sub G_MouseDown(sender As Object, e As MouseEventArgs) Handles G.MouseDown
-        OnMouseDown(e)
-    End Sub
     Private Sub G_MouseUp(sender As Object, e As MouseEventArgs) Handles G.MouseUp
         OnMouseUp(e)
     End Sub
