@@ -129,7 +129,7 @@ Public Class PrintControl
             Case PrintingSystemCommand.PageOrientation
                 Pick({"Portrait", "Landscape"}, Sub(i) SetPage(p.Margins, i = 1, p.Paper))
             Case PrintingSystemCommand.PaperSize
-                Dim sizes = New PrinterSettings().PaperSizes.Cast(Of PaperSize).ToList()
+                Dim sizes = New PrinterSettings().PaperSizes.Cast(Of PaperSize).Where(Function(z) z.Width > 0 AndAlso (z.Kind <> PaperKind.Custom OrElse z.PaperName Like "A[345]")).ToList()
                 Pick(sizes.Select(Function(z) z.PaperName), Sub(i) SetPage(p.Margins, p.Landscape, sizes(i)))
             Case PrintingSystemCommand.ShowFirstPage : ShowPage(0)
             Case PrintingSystemCommand.ShowPrevPage : ShowPage(Cur - 1)
@@ -149,9 +149,8 @@ Public Class PrintControl
                                                                          End Sub)
             Case PrintingSystemCommand.ExportFile, PrintingSystemCommand.SendFile
                 Dim send = command = PrintingSystemCommand.SendFile
-                Dim f = {"Pdf", "Htm", "Mht", "Rtf", "Xls", "Csv", "Txt", "Graphic"}.Where(Function(x) Not send OrElse x <> "Htm").ToList()
-                Pick(f.Select(Function(x) If(x = "Graphic", "Image", If(x = "Xls", "Excel", If(x = "Htm", "HTML", x.ToUpper()))) & " File"),
-                     Sub(i) ExecCommand(CType([Enum].Parse(GetType(PrintingSystemCommand), If(send, "Send", "Export") & f(i)), PrintingSystemCommand)))
+                Dim f = {"Pdf PDF", "Htm HTML", "Mht MHT", "Rtf RTF", "Xls Excel", "Csv CSV", "Txt Text", "Graphic Image"}.Where(Function(x) Not send OrElse x(0) <> "H"c).Select(Function(x) x.Split(" "c)).ToList()
+                Pick(f.Select(Function(x) x(1) & " File"), Sub(i) ExecCommand(CType([Enum].Parse(GetType(PrintingSystemCommand), If(send, "Send", "Export") & f(i)(0)), PrintingSystemCommand)))
             Case PrintingSystemCommand.ClosePreview : FindForm()?.Close()
             Case Else
                 If command.ToString().StartsWith("Export") OrElse command.ToString().StartsWith("Send") Then Exporter.Export(mPs, command)

@@ -71,8 +71,14 @@ Public Class PrintableComponentLink
     Inherits DevExpress.XtraPrinting.LinkBase
     Public Property Component As IPrintable
 
+    ' The control's table (captions may keep their line breaks, cells not) and/or picture.
     Friend Function Capture() As Block
-        Dim c = CType(Component, System.Windows.Forms.Control)
+        Dim b = Read(CType(Component, System.Windows.Forms.Control))
+        If b.Rows IsNot Nothing Then b.Rows = b.Rows.Select(Function(r, i) r.Select(Function(x) If(i = 0, (x & "").Replace(vbCrLf, vbLf), (x & "").Replace(vbCrLf, " ").Replace(vbLf, " "))).ToArray()).ToList()
+        Return b
+    End Function
+
+    Private Shared Function Read(c As System.Windows.Forms.Control) As Block
         Dim b As New Block, g = FindGrid(c)
         If g IsNot Nothing Then
             Dim cols = g.Columns.Cast(Of DataGridViewColumn).Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).ToList()
@@ -152,12 +158,22 @@ Public Class PrintingSystem
                                       i = If(some, pd.PrinterSettings.FromPage - 1, 0)
                                       last = If(some, pd.PrinterSettings.ToPage, Document.Pages.Count)
                                   End Sub
-        ' Landscape pages are turned onto portrait paper here: Mono's printing misplaces texts on landscape paper.
+        ' A landscape page goes on portrait paper as a turned picture: Mono's printing misplaces texts on landscape
+        ' paper and under a turned drawing.
         AddHandler pd.PrintPage, Sub(s, e)
-                                     Dim g = e.Graphics, st = g.Save()
+                                     Dim g = e.Graphics, st = g.Save(), sz = PageSettings.Size
                                      g.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
-                                     If PageSettings.Landscape Then g.TranslateTransform(0, PageSettings.Paper.Height) : g.RotateTransform(-90)
-                                     Render(g, Document.Pages(i))
+                                     If PageSettings.Landscape Then
+                                         Using b As New Bitmap(sz.Width * 2, sz.Height * 2), bg = Graphics.FromImage(b)
+                                             bg.Clear(Color.White)
+                                             bg.ScaleTransform(2, 2)
+                                             Render(bg, Document.Pages(i))
+                                             b.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                                             g.DrawImage(b, 0, 0, sz.Height, sz.Width)
+                                         End Using
+                                     Else
+                                         Render(g, Document.Pages(i))
+                                     End If
                                      g.Restore(st)
                                      i += 1
                                      e.HasMorePages = i < last
@@ -199,18 +215,18 @@ Public Class PrintingSystem
                 Next
                 Dim k = Math.Min(1, W / Math.Max(wid.Sum(), 1))
                 Dim f = New Font(Body.FontFamily, Body.Size * Math.Max(k, 0.6F), GraphicsUnit.World), hf = New Font(f, FontStyle.Bold)
-                Dim rh = Meas.MeasureString("Ag", f).Height + 4
+                Dim lh = Meas.MeasureString("Ag", f).Height, rh = lh + 4, hh = lh * b.Rows(0).Max(Function(c) c.Split(vbLf).Length) + 4
                 Dim AddRow = Sub(cells As String(), head As Boolean)
                                  Dim x = L
                                  For i = 0 To n - 1
-                                     Dim num = Not head AndAlso IsNumeric(cells(i))
-                                     pg.Add(New Op With {.Text = Fit(cells(i), If(head, hf, f), wid(i) * k - 6), .Font = If(head, hf, f), .Box = True, .Fill = head,
-                                            .Align = If(num, StringAlignment.Far, StringAlignment.Near), .R = New RectangleF(x, y, wid(i) * k, rh)})
-                                     x += wid(i) * k
+                                     Dim cw = wid(i) * k, num = Not head AndAlso IsNumeric(cells(i))
+                                     pg.Add(New Op With {.Text = String.Join(vbLf, cells(i).Split(vbLf).Select(Function(t) Fit(t, If(head, hf, f), cw - 6))), .Font = If(head, hf, f), .Box = True, .Fill = head,
+                                            .Align = If(num, StringAlignment.Far, StringAlignment.Near), .R = New RectangleF(x, y, cw, If(head, hh, rh))})
+                                     x += cw
                                  Next
-                                 y += rh
+                                 y += If(head, hh, rh)
                              End Sub
-                If y + 2 * rh > bottom AndAlso y > top Then NewPage()
+                If y + hh + rh > bottom AndAlso y > top Then NewPage()
                 AddRow(b.Rows(0), True)
                 For ri = 1 To b.Rows.Count - 1
                     If y + rh > bottom Then NewPage() : AddRow(b.Rows(0), True)
@@ -387,8 +403,11 @@ Friend Module Exporter
                             Dim r As New PdfSharp.Drawing.XRect(x.R.X, x.R.Y, x.R.Width, x.R.Height)
                             If x.Fill Then g.DrawRectangle(PdfSharp.Drawing.XBrushes.Gainsboro, r)
                             If x.Img IsNot Nothing Then g.DrawImage(PdfSharp.Drawing.XImage.FromStream(Png(x.Img)), r)
-                            If x.Text IsNot Nothing Then g.DrawString(x.Text, New PdfSharp.Drawing.XFont(x.Font.Name, x.Font.Size, If(x.Font.Bold, PdfSharp.Drawing.XFontStyle.Bold, 0)), PdfSharp.Drawing.XBrushes.Black,
-                                New PdfSharp.Drawing.XRect(r.X + 3, r.Y, r.Width - 6, r.Height), {PdfSharp.Drawing.XStringFormats.CenterLeft, PdfSharp.Drawing.XStringFormats.Center, PdfSharp.Drawing.XStringFormats.CenterRight}(x.Align))
+                            Dim ls = If(x.Text, "").Split(vbLf), lh = (r.Height - 4) / ls.Length
+                            For j = 0 To If(x.Text Is Nothing, -1, ls.Length - 1)
+                                g.DrawString(ls(j), New PdfSharp.Drawing.XFont(x.Font.Name, x.Font.Size, If(x.Font.Bold, PdfSharp.Drawing.XFontStyle.Bold, 0)), PdfSharp.Drawing.XBrushes.Black,
+                                    New PdfSharp.Drawing.XRect(r.X + 3, r.Y + 2 + j * lh, r.Width - 6, lh), {PdfSharp.Drawing.XStringFormats.CenterLeft, PdfSharp.Drawing.XStringFormats.Center, PdfSharp.Drawing.XStringFormats.CenterRight}(x.Align))
+                            Next
                             If x.Box Then g.DrawRectangle(PdfSharp.Drawing.XPens.Gray, r)
                         Next
                     End Using
@@ -421,7 +440,7 @@ Friend Module Exporter
                 Return
             Case "Csv", "Txt"
                 For Each r In title.Select(Function(t) {t}).Concat(tables.SelectMany(Function(t) t.Concat({New String() {}})))
-                    o.AppendLine(String.Join(If(fmt = "Csv", ",", vbTab), r.Select(Function(c) If(fmt = "Csv" AndAlso c.IndexOfAny({","c, """"c, ControlChars.Lf}) >= 0, """" & c.Replace("""", """""") & """", c))))
+                    o.AppendLine(String.Join(If(fmt = "Csv", ",", vbTab), r.Select(Function(c) If(fmt = "Csv" AndAlso c.IndexOfAny({","c, """"c, ControlChars.Lf}) >= 0, """" & c.Replace("""", """""") & """", c.Replace(vbLf, " ")))))
                 Next
             Case "Rtf"
                 o.Append("{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\fs20 ")
@@ -458,7 +477,7 @@ Friend Module Exporter
     End Sub
 
     Private Function Rtf(s As String) As String
-        Return String.Concat(s.Select(Function(c) If(c = "\"c OrElse c = "{"c OrElse c = "}"c, "\" & c, If(AscW(c) > 127, "\u" & AscW(c) & "?", CStr(c)))))
+        Return String.Concat(s.Select(Function(c) If(c = "\"c OrElse c = "{"c OrElse c = "}"c, "\" & c, If(AscW(c) > 127, "\u" & AscW(c) & "?", If(c = vbLf, "\line ", CStr(c))))))
     End Function
 
     Private Function Png(img As Image) As MemoryStream
