@@ -202,8 +202,8 @@ End Class
 ' Shown as a strip of page tabs (with the application menu button) over a strip of the selected page's groups.
 Public Class RibbonControl
     Inherits System.Windows.Forms.Control
-    Private ReadOnly hdr As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top}
-    Private ReadOnly body As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .AutoSize = False}
+    Private ReadOnly hdr As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .ShowItemToolTips = False}
+    Private ReadOnly body As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .AutoSize = False, .LayoutStyle = ToolStripLayoutStyle.Flow}
     Private mSel As RibbonPage, mMin As Boolean, mCaption As String, mDoc As String, inited As Boolean
     Private merged As RibbonControl
     Friend Owner As RibbonControl
@@ -212,6 +212,7 @@ Public Class RibbonControl
         Dock = DockStyle.Top
         Controls.Add(body)
         Controls.Add(hdr)
+        AddHandler body.LayoutCompleted, Sub() FitHeight()
     End Sub
     Public Property ApplicationButtonDropDownControl As Object
     Public Property ApplicationButtonKeyTip As String
@@ -327,7 +328,10 @@ Public Class RibbonControl
         If am IsNot Nothing Then
             Dim b As New ToolStripDropDownButton("File", ApplicationIcon)
             am.FillMenu(b.DropDownItems)
-            AddHandler b.DropDownOpening, Sub() am.FillMenu(b.DropDownItems)
+            AddHandler b.DropDownOpening, Sub()
+                                              KeepTillExit(b.DropDown)
+                                              am.FillMenu(b.DropDownItems)
+                                          End Sub
             hdr.Items.Add(b)
         End If
         For Each p In all
@@ -336,7 +340,7 @@ Public Class RibbonControl
             AddHandler t.Click, Sub() SelectedPage = pg
             hdr.Items.Add(t)
         Next
-        Dim m As New ToolStripButton(If(mMin, "v", "^")) With {.Alignment = ToolStripItemAlignment.Right, .ToolTipText = "Minimize the Ribbon"}
+        Dim m As New ToolStripButton(If(mMin, "v", "^")) With {.Alignment = ToolStripItemAlignment.Right}
         AddHandler m.Click, Sub() Minimized = Not Minimized
         hdr.Items.Add(m)
         BarItem.ClearStrip(body.Items)
@@ -347,11 +351,15 @@ Public Class RibbonControl
                 BarItem.FillStrip(body.Items, g.ItemLinks, True)
             Next
         End If
-        ' Mono sizes a horizontal strip to its default height, so the body is sized to its tallest item.
-        body.Height = body.Items.Cast(Of ToolStripItem)().Select(Function(i) i.GetPreferredSize(Size.Empty).Height).DefaultIfEmpty(16).Max() + 6
         body.Visible = Not mMin
-        Height = hdr.PreferredSize.Height + If(mMin, 0, body.Height)
+        FitHeight()
         If StatusBar IsNot Nothing Then StatusBar.Build()
+    End Sub
+    ' The groups wrap onto as many rows as the width needs.
+    Private Sub FitHeight()
+        Dim h = body.Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Select(Function(i) i.Bounds.Bottom).DefaultIfEmpty(20).Max() + 4
+        If body.Height <> h Then body.Height = h
+        Height = hdr.PreferredSize.Height + If(mMin, 0, body.Height)
     End Sub
     Private Sub ShowTitle()
         Dim f = FindForm()
@@ -360,6 +368,10 @@ Public Class RibbonControl
     Protected Overrides Sub OnCreateControl()
         MyBase.OnCreateControl()
         Build()
+    End Sub
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then Items.List.OfType(Of BarEditItem)().ToList().ForEach(Sub(i) i.DropEditor())
+        MyBase.Dispose(disposing)
     End Sub
     ' On an MDI parent the active child's ribbon is merged in (MdiMergeStyle Always).
     Protected Overrides Sub OnParentChanged(e As EventArgs)

@@ -103,7 +103,10 @@ Public Class BarButtonItem
         If pm Is Nothing Then Return MyBase.MakeView(large)
         Dim d As ToolStripDropDownItem = If(ActAsDropDown, New ToolStripDropDownButton(), New ToolStripSplitButton())
         pm.FillMenu(d.DropDownItems)
-        AddHandler d.DropDownOpening, Sub() pm.FillMenu(d.DropDownItems)
+        AddHandler d.DropDownOpening, Sub()
+                                          KeepTillExit(d.DropDown)
+                                          pm.FillMenu(d.DropDownItems)
+                                      End Sub
         Return Setup(d, large)
     End Function
     Friend Overrides Function MakeMenuItem() As ToolStripItem
@@ -163,15 +166,24 @@ Public Class BarEditItem
     End Property
     Public Property Width As Integer
     Public Event EditValueChanged As EventHandler
+    ' Called when the ribbon holding the item goes: the editor leaves any strip showing it and is disposed.
+    Friend Sub DropEditor()
+        If ed Is Nothing Then Return
+        For Each v In Views.ToList()
+            If v.Owner IsNot Nothing Then v.Owner.Items.Remove(v)
+        Next
+        Views.Clear()
+        ed.Dispose()
+        ed = Nothing
+    End Sub
     ' One editor per item, made from its repository item; it moves to whichever strip shows the item.
     Friend Overrides Function MakeView(large As Boolean) As ToolStripItem
         If ed Is Nothing Then
             ed = Edit.CreateEditor()
-            ed.Width = If(Width > 0, Width, 100)
             ed.EditValue = mValue
             AddHandler ed.EditValueChanged, Sub() EditValue = ed.EditValue
         End If
-        Return Setup(New ToolStripControlHost(ed), False)
+        Return Setup(New EditorHost(ed) With {.AutoSize = False, .Size = New Size(If(Width > 0, Width, 100), Math.Max(ed.Height, 22))}, False)
     End Function
 End Class
 
@@ -444,6 +456,7 @@ Public Class BarSubItem
     Private Function SubMenu(d As ToolStripDropDownItem) As ToolStripDropDownItem
         FillMenu(d.DropDownItems, Links)
         AddHandler d.DropDownOpening, Sub()
+                                          KeepTillExit(d.DropDown)
                                           RaiseEvent Popup(Me, EventArgs.Empty)
                                           FillMenu(d.DropDownItems, Links)
                                       End Sub
@@ -530,7 +543,10 @@ Public Class PopupMenu
     Public Property Ribbon As RibbonControl
     Public Sub ShowPopup(p As Point)
         RaiseEvent Popup(Me, EventArgs.Empty)
-        If menu Is Nothing Then menu = New ContextMenuStrip()
+        If menu Is Nothing Then
+            menu = New ContextMenuStrip()
+            KeepTillExit(menu)
+        End If
         FillMenu(menu.Items)
         menu.Show(p)
     End Sub
@@ -549,6 +565,26 @@ Public Class RibbonGalleryBarItem
     Public Sub New()
     End Sub
     Public ReadOnly Property Gallery As InRibbonGallery = New InRibbonGallery()
+End Class
+
+Friend Module BarCleanup
+    Private ReadOnly shown As New List(Of IDisposable)
+    ' Mono's finalizer of a painted control calls into X11 and fails at exit, so menus that were shown
+    ' are disposed when the application exits.
+    Friend Sub KeepTillExit(c As IDisposable)
+        If shown.Count = 0 Then AddHandler Application.ApplicationExit, Sub() shown.ForEach(Sub(x) x.Dispose())
+        If Not shown.Contains(c) Then shown.Add(c)
+    End Sub
+End Module
+
+' Hosts a bar editor without owning it: the editor belongs to its BarEditItem and moves between strips.
+Friend Class EditorHost
+    Inherits ToolStripControlHost
+    Friend Sub New(c As System.Windows.Forms.Control)
+        MyBase.New(c)
+    End Sub
+    Protected Overrides Sub Dispose(disposing As Boolean)
+    End Sub
 End Class
 
 Public Class StandaloneBarDockControl
