@@ -12,10 +12,12 @@ Public Class BandedGridColumn
 End Class
 
 ' A grid view whose columns sit under bands: the columns show band by band, and each band's caption
-' is painted across its columns above their headers. A band fixed to the left stays in view.
+' is painted across its columns above their headers. The columns of a band fixed to the left are
+' painted in the row headers, which stay in view (Mono's DataGridView does not keep frozen columns).
 Public Class BandedGridView
     Inherits DevExpress.XtraGrid.Views.Grid.GridView
     Private Const BandH As Integer = 22
+    Private Fixed As New List(Of GridColumn)
     Public Sub New()
         Bands = New GridBandCollection(Me)
         Grid.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
@@ -32,11 +34,30 @@ Public Class BandedGridView
     End Function
     Friend Overrides Sub Layout()
         Grid.ColumnHeadersHeight = BandH + If(ColumnPanelRowHeight > 0, ColumnPanelRowHeight, BandH)
+        Fixed = VisibleCols().Where(Function(c) Bands.Any(Function(b) b.Fixed = FixedStyle.Left AndAlso b.Columns.Contains(c))).ToList()
         For Each dc As DataGridViewColumn In Grid.Columns
-            dc.Frozen = Bands.Any(Function(b) b.Fixed = FixedStyle.Left AndAlso b.Columns.Contains(dc.Tag))
+            dc.Visible = Not Fixed.Contains(dc.Tag)
         Next
+        If Fixed.Count > 0 Then Grid.RowHeadersVisible = True : Grid.RowHeadersWidth = Math.Max(4, Fixed.Sum(Function(c) c.W))
+    End Sub
+    Private Sub PaintFixed(e As DataGridViewCellPaintingEventArgs)
+        e.PaintBackground(e.CellBounds, False)
+        Dim h = If(e.RowIndex < 0, NoRow, HandleOf(Grid.Rows(e.RowIndex).Tag)), x = e.CellBounds.X
+        For Each c In Fixed
+            Dim r As New Rectangle(x, e.CellBounds.Y, c.W, e.CellBounds.Height), v = If(h >= 0, GetRowCellValue(h, c), Nothing), img = ImageOf(c, v)
+            If e.RowIndex < 0 Then r.Y += BandH : r.Height -= BandH
+            If img IsNot Nothing Then
+                e.Graphics.DrawImage(img, r.X + (r.Width - img.Width) \ 2, r.Y + (r.Height - img.Height) \ 2)
+            Else
+                TextRenderer.DrawText(e.Graphics, If(e.RowIndex < 0, If(c.OptionsColumn.ShowCaption, c.Caption, ""), If(h >= 0, DisplayText(c, v), "")), Grid.Font, r,
+                    SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            End If
+            x += c.W
+        Next
+        e.Handled = True
     End Sub
     Private Sub PaintHeader(sender As Object, e As DataGridViewCellPaintingEventArgs)
+        If e.ColumnIndex = -1 AndAlso Fixed.Count > 0 Then PaintFixed(e) : Return
         If e.RowIndex <> -1 OrElse e.ColumnIndex < 0 Then Return
         e.PaintBackground(e.CellBounds, False)
         Dim r = e.CellBounds
@@ -48,8 +69,8 @@ Public Class BandedGridView
     Private Sub PaintBands(sender As Object, e As PaintEventArgs)
         If Not Grid.ColumnHeadersVisible Then Return
         For Each b In Bands
-            Dim r = Rectangle.Empty
-            For Each dc As DataGridViewColumn In Grid.Columns
+            Dim r = If(b.Fixed = FixedStyle.Left AndAlso Fixed.Count > 0, Grid.GetCellDisplayRectangle(-1, -1, False), Rectangle.Empty)
+            For Each dc As DataGridViewColumn In Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(x) x.Visible)
                 Dim cr = If(b.Columns.Contains(dc.Tag), Grid.GetColumnDisplayRectangle(dc.Index, True), Rectangle.Empty)
                 If cr.Width > 0 Then r = If(r.IsEmpty, cr, Rectangle.Union(r, cr))
             Next

@@ -282,7 +282,7 @@ Public Class ColumnView
         Try
             For Each r As DataGridViewRow In Grid.Rows
                 If Not Same(r.Tag, fk) Then Continue For
-                Dim dc = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.Tag Is c)
+                Dim dc = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.Tag Is c AndAlso x.Visible)
                 If dc Is Nothing Then dc = Grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
                 If dc IsNot Nothing Then Grid.CurrentCell = r.Cells(dc.Index)
                 Exit For
@@ -345,7 +345,8 @@ Public Class ColumnView
                               End Sub
         Grid.Parent.Controls.Add(x)
         x.BringToFront()
-        x.Focus()
+        ' After the click that started editing, which the grid ends by taking the focus.
+        Grid.BeginInvoke(New MethodInvoker(Sub() x.SelectNextControl(Nothing, True, True, True, False)))
     End Sub
     Private Sub EndCell(sender As Object, e As DataGridViewCellEventArgs)
         Dim r = Grid.Rows(e.RowIndex), c = CType(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
@@ -380,7 +381,7 @@ Public Class ColumnView
         need = False
         CloseEditor()
         Model()
-        Dim fc = FocusedColumn, top = Grid.FirstDisplayedScrollingRowIndex, gv = TryCast(Me, GridView)
+        Dim fc = FocusedColumn, top = Grid.FirstDisplayedScrollingRowIndex, hs = Grid.HorizontalScrollingOffset, gv = TryCast(Me, GridView)
         filling = True
         Grid.Rows.Clear()
         Grid.Columns.Clear()
@@ -415,12 +416,14 @@ Public Class ColumnView
             If gv IsNot Nothing AndAlso gv.OptionsView.ShowFooter Then AddRow(Grid)
         End If
         ShowFocus(fc)
-        If fk Is Nothing AndAlso Grid.CurrentRow IsNot Nothing Then fk = Grid.CurrentRow.Tag
         Try
             If top > 0 Then Grid.FirstDisplayedScrollingRowIndex = Math.Min(top, Grid.Rows.Count - 1)
+            Grid.HorizontalScrollingOffset = hs
         Catch
         End Try
         filling = False
+        ' A focused row that is gone leaves the focus on the grid's current row.
+        If HandleOf(fk) = NoRow AndAlso Grid.CurrentRow IsNot Nothing AndAlso Grid.CurrentRow.Tag IsNot Grid Then SetFocus(Grid.CurrentRow.Tag, False)
         If GridControl IsNot Nothing AndAlso GridControl.MainView Is Me Then GridControl.ShowDetail()
         If Par IsNot Nothing Then CType(Par, ColumnView).Grid.Invalidate()
     End Sub
@@ -428,7 +431,8 @@ Public Class ColumnView
         Dim r = Grid.Rows(Grid.Rows.Add())
         r.Tag = tag
         r.ReadOnly = Not TypeOf tag Is DataRow AndAlso tag IsNot NewRow
-        If tag Is Grid Then r.DefaultCellStyle.Font = New Font(Grid.Font, FontStyle.Bold) : r.DefaultCellStyle.BackColor = SystemColors.Control
+        If tag Is Grid Then r.DefaultCellStyle = New DataGridViewCellStyle With {.Font = New Font(Grid.Font, FontStyle.Bold), .BackColor = SystemColors.Control,
+            .SelectionBackColor = SystemColors.Control, .SelectionForeColor = SystemColors.ControlText}
         ShowRow(r)
     End Sub
     ' Puts the current values in a grid row (for the footer, the sums of the columns that have one).
@@ -482,15 +486,18 @@ Public Class ColumnView
     ' A cell edited by an image combo shows the image of its value.
     Private Sub PaintImage(sender As Object, e As DataGridViewCellPaintingEventArgs)
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-        Dim ri = TryCast(CType(Grid.Columns(e.ColumnIndex).Tag, GridColumn).ColumnEdit, RepositoryItemImageComboBox)
-        Dim il = TryCast(ri?.SmallImages, ImageCollection)
-        Dim it = ri?.Items.Cast(Of ImageComboBoxItem).FirstOrDefault(Function(x) Equals(x.Value, e.Value))
-        If il Is Nothing OrElse it Is Nothing OrElse it.ImageIndex < 0 OrElse it.ImageIndex >= il.Images.List.Count Then Return
+        Dim img = ImageOf(CType(Grid.Columns(e.ColumnIndex).Tag, GridColumn), e.Value)
+        If img Is Nothing Then Return
         e.Paint(e.ClipBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground)
-        Dim img = il.Images(it.ImageIndex)
         e.Graphics.DrawImage(img, e.CellBounds.X + (e.CellBounds.Width - img.Width) \ 2, e.CellBounds.Y + (e.CellBounds.Height - img.Height) \ 2)
         e.Handled = True
     End Sub
+    Friend Function ImageOf(c As GridColumn, v As Object) As Image
+        Dim ri = TryCast(c.ColumnEdit, RepositoryItemImageComboBox)
+        Dim il = TryCast(ri?.SmallImages, ImageCollection)
+        Dim it = ri?.Items.Cast(Of ImageComboBoxItem).FirstOrDefault(Function(x) Equals(x.Value, v))
+        Return If(il Is Nothing OrElse it Is Nothing OrElse it.ImageIndex < 0 OrElse it.ImageIndex >= il.Images.List.Count, Nothing, il.Images(it.ImageIndex))
+    End Function
     Private Sub ClickCell(sender As Object, e As DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Return
         Dim g = TryCast(Grid.Rows(e.RowIndex).Tag, Grp)
