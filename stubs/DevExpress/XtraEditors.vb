@@ -35,6 +35,10 @@ Public Class BaseButton
     End Property
     Public ReadOnly Property LookAndFeel As New UserLookAndFeel()
     Public Property ToolTip As String
+    ' A button without focus (AllowFocus False) still clicks; Button.PerformClick needs a selectable one.
+    Public Shadows Sub PerformClick()
+        If Enabled AndAlso Visible Then OnClick(EventArgs.Empty)
+    End Sub
     ' The picture sits left of the text, as on DevExpress buttons.
     Public Shadows Property Image As Image
         Get

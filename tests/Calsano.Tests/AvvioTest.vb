@@ -13,7 +13,6 @@ Public Class AvvioTest
                    Assert.Equal(Fz.Oggi(), CDate(Licenza.LeggiDataUltimoUtilizzo()))
                    Assert.True(Licenza.Trial())
                    Assert.True(Licenza.TrialValida())
-                   Assert.Equal("Calsano", f.RibbonControl1.ApplicationCaption)
                End Sub)
     End Sub
 

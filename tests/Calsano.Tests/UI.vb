@@ -66,7 +66,9 @@ Public Module UI
         AddHandler tm.Tick, Sub()
                                 For Each f As Form In Application.OpenForms
                                     If f.Visible AndAlso f.GetType.FullName.Contains("MessageBox") Then
-                                        testi.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                        ' Mono's message box draws its text, which it keeps in msgbox_text.
+                                        Dim testo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
+                                        testi.Add(f.Text & ": " & If(testo, String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))))
                                         f.Close()
                                         Exit Sub
                                     End If
@@ -100,4 +102,67 @@ Public Module UI
                End Sub)
         Return nome
     End Function
+
+    ''' <summary>
+    ''' The main window on screen with the open file's lists and views, as the program's start
+    ''' leaves it (trial notice closed, panes shown).
+    ''' </summary>
+    Public Function Finestra() As FM
+        Dim f As FM = Principale()
+        If Not f.Visible Then
+            AlDialogo(Of frmTrial)(Sub(d) d.Close())
+            f.Show()
+            f.GetType.GetMethod("VisualizzaControlli", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+        End If
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Runs Jet SQL with ? parameters on the open file and returns the first value.</summary>
+    Public Function Sql(testo As String, ParamArray valori() As Object) As Object
+        Dim c = Com.CN.CreateCommand()
+        c.CommandText = testo
+        For Each v In valori
+            Dim p = c.CreateParameter()
+            p.Value = v
+            c.Parameters.Add(p)
+        Next
+        Return c.ExecuteScalar()
+    End Function
+
+    ''' <summary>
+    ''' A new file, reopened by GF.Apri and shown in the main window, with employees 1 Anna, 2 Bruno
+    ''' (inactive) and 3 Carla, centre 1 Sede, absence 1 Ferie and entries 1-6: attendance on
+    ''' 4 March 2024 Anna 8 and Bruno 6, on 5 March Anna 4 and Carla 10; Anna's absence of 8 on
+    ''' 6 March; Anna's attendance of 9 on 1 April.
+    ''' </summary>
+    Public Function FileDiProva() As String
+        Dim nome As String = NuovoFile()
+        Esegui(Sub()
+                   For Each n In {"Anna", "Bruno", "Carla"}
+                       Sql("INSERT INTO Dipendenti (Nome, Attivo) VALUES (?, ?)", n, n <> "Bruno")
+                   Next
+                   Sql("INSERT INTO Center (Nome) VALUES ('Sede')")
+                   Sql("INSERT INTO Assenze (Nome) VALUES ('Ferie')")
+                   For Each r In {(1, 4, 8), (2, 4, 6), (1, 5, 4), (3, 5, 10), (1, 6, 8), (1, 32, 9)}
+                       Dim p As Boolean = r.Item2 <> 6
+                       Sql("INSERT INTO Registrazioni (Tipo, Data, IDDipendente, IDCenter, IDAssenza, Ore1, Presenze, Assenze) VALUES (?, ?, ?, ?, ?, ?, ?, ?)",
+                           If(p, "P", "A"), New Date(2024, 3, 1).AddDays(r.Item2 - 1), r.Item1, If(p, 1, DBNull.Value), If(p, DBNull.Value, 1),
+                           If(p, r.Item3, DBNull.Value), If(p, r.Item3, DBNull.Value), If(p, DBNull.Value, r.Item3))
+                   Next
+                   GF.ChiudiConnessione()
+                   Assert.True(GF.Apri(nome))
+                   Finestra()
+               End Sub)
+        Return nome
+    End Function
+
+    ''' <summary>Selects the rows of a grid that the test picks, as clicks with Ctrl do.</summary>
+    Public Sub Seleziona(g As DevExpress.XtraGrid.GridControl, scelta As Func(Of DataRow, Boolean))
+        Application.DoEvents()
+        For Each r As DataGridViewRow In g.Controls.OfType(Of DataGridView).Single.Rows
+            Dim d = TryCast(r.Tag, DataRow)
+            r.Cells(0).Selected = d IsNot Nothing AndAlso scelta(d)
+        Next
+    End Sub
 End Module
