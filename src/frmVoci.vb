@@ -329,7 +329,8 @@ Public Class frmVoci
         If Salva() Then
             Com.RefreshTutto(False)
 
-            BS.AddNew()
+            ' Mono's BindingSource.AddNew does not move to the new row, so Position is set here.
+            BS.Position = BS.IndexOf(BS.AddNew())
             ' The title changes only if the edit caption contains "Edit".
             Me.Text = Replace(Me.Text, "Edit", "Add")
         End If

@@ -25,20 +25,18 @@ End Module
 
 Public Class BaseButton
     Inherits System.Windows.Forms.Button
+    ' Only keeps the button out of the tab order: it must stay selectable, or PerformClick and the
+    ' form's AcceptButton/CancelButton would not click it.
     Public Property AllowFocus As Boolean
         Get
-            Return GetStyle(ControlStyles.Selectable)
+            Return TabStop
         End Get
         Set(value As Boolean)
-            SetStyle(ControlStyles.Selectable, value)
+            TabStop = value
         End Set
     End Property
     Public ReadOnly Property LookAndFeel As New UserLookAndFeel()
     Public Property ToolTip As String
-    ' A button without focus (AllowFocus False) still clicks; Button.PerformClick needs a selectable one.
-    Public Shadows Sub PerformClick()
-        If Enabled AndAlso Visible Then OnClick(EventArgs.Empty)
-    End Sub
     ' The picture sits left of the text, as on DevExpress buttons.
     Public Shadows Property Image As Image
         Get
