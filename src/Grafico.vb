@@ -890,6 +890,15 @@ Public Class Grafico
                 For Each row In res.Rows
                     row("Argomento") = Fz.DataAAAAMMGG(Fz.FineSettimana(CDate(row("Argomento"))))
                 Next
+                ' A week across New Year comes as two groups (Year(Data) differs) with the same
+                ' argument, so their sums are added into the first one's point.
+                For i As Integer = res.Rows.Count - 1 To 1 Step -1
+                    row = res.Select("Argomento='" & res.Rows(i)("Argomento") & "'")(0)
+                    If row IsNot res.Rows(i) Then
+                        row("Valore") += res.Rows(i)("Valore")
+                        res.Rows.RemoveAt(i)
+                    End If
+                Next
 
             Case ("By Month")
 
