@@ -123,6 +123,7 @@ Public Class ClasseOpzioniGRA
         r.Crescente = Me.Crescente
         r.Argomento = Me.Argomento
         r.Percento = Me.Percento
+        r.Valori = Me.Valori
         r.Label = Me.Label
         Return r
     End Function
