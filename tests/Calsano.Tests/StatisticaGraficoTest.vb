@@ -94,8 +94,8 @@ Public Class StatisticaGraficoTest
     Public Sub StatisticaSommaPerVoceEIntervallo()
         Dim v = Apri(Of Statistica)()
         Esegui(Sub()
-                   Assert.Equal({"Bianchi 2024/Attendance hrs=5.00", "Bianchi 2024/Expenses $=12.00", "Rossi 2024/Attendance hrs=7.00", "Rossi 2024/Absences hrs=4.00",
-                                 "Grand Total 2024/Attendance hrs=12.00", "Grand Total 2024/Absences hrs=4.00", "Grand Total 2024/Expenses $=12.00"}, Celle(v))
+                   Assert.Equal({"Bianchi 2024/Attendance hrs=5.00", $"Bianchi 2024/Expenses {Com.Preferenze.SimboloValuta}=12.00", "Rossi 2024/Attendance hrs=7.00", "Rossi 2024/Absences hrs=4.00",
+                                 "Grand Total 2024/Attendance hrs=12.00", "Grand Total 2024/Absences hrs=4.00", $"Grand Total 2024/Expenses {Com.Preferenze.SimboloValuta}=12.00"}, Celle(v))
                    ' Each interval regroups the dates (Grand Total attendance): Da and Da+7 share a weekday.
                    Dim W = Function(d As Date) $"2024/Week {Fz.NumeroSettimana(d)} ({Fz.NomeSettimana(Fz.InizioSettimana(d))})/Attendance hrs="
                    For Each x In {(v.cmdNessunIntervallo, {"Attendance hrs=12.00"}), (v.cmdGiornoDellaSettimana, {$"{Da:dddd}/Attendance hrs=12.00"}),
