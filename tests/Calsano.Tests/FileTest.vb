@@ -1,6 +1,5 @@
 Imports System.Data.Common
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Res = Calsano.My.Resources.Resources
 
@@ -139,23 +138,8 @@ Public Class FileTest
 
     ''' <summary>Open Demo File, the action done in its dialog; answers Yes to message boxes, closes others.</summary>
     Private Shared Function FileDemo(azione As Action(Of frmDemo)) As List(Of String)
-        ' xunit runs a shadow copy of the program, without the template beside it.
-        Dim modello = Com.PercorsoProgramma() & "DBTemplate.ti_"
-        If Not File.Exists(modello) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DBTemplate.ti_"), modello)
-        Dim testi As New List(Of String)
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Visible AndAlso x.GetType.Name = "MessageBoxForm").ToList()
-                                    testi.Add(f.Text & ": " & f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                    Dim sì = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
-                                    If sì Is Nothing Then f.Close() Else sì.PerformClick()
-                                Next
-                            End Sub
-        tm.Start()
         AlDialogo(Of frmDemo)(azione)
-        Principale().cmdApriDemoFile.PerformClick()
-        tm.Dispose()
-        Return testi
+        Return Messaggi(Sub() Principale().cmdApriDemoFile.PerformClick(), True)
     End Function
 
     <Fact>

@@ -59,8 +59,11 @@ Public Module UI
         tm.Start()
     End Sub
 
-    ''' <summary>Closes every message box the program shows while the action runs.</summary>
-    Public Function Messaggi(azione As Action) As List(Of String)
+    ''' <summary>
+    ''' Closes every message box the program shows while the action runs, or answers Yes where a box
+    ''' asks and Sì is set.
+    ''' </summary>
+    Public Function Messaggi(azione As Action, Optional Sì As Boolean = False) As List(Of String)
         Dim testi As New List(Of String)
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
@@ -69,7 +72,8 @@ Public Module UI
                                         ' Mono's message box draws its text, which it keeps in msgbox_text.
                                         Dim testo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
                                         testi.Add(f.Text & ": " & If(testo, String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))))
-                                        f.Close()
+                                        Dim bottoneSì = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
+                                        If Sì AndAlso bottoneSì IsNot Nothing Then bottoneSì.PerformClick() Else f.Close()
                                         Exit Sub
                                     End If
                                 Next
