@@ -67,6 +67,11 @@ Module Com
         Help.ShowHelp(Mee, PercorsoProgramma() & "Calsano.chm", HelpNavigator.TopicId, Argomento)
     End Sub
 
+    ''' <summary>Opens a web page in the browser: Mono on Unix opens no URL by itself, xdg-open does.</summary>
+    Public Sub ApriSito(ByVal Url As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", Url) Else Process.Start(Url)
+    End Sub
+
     Public Sub GettingStarted()
         Try
             ' Any failure to start the viewer, including a missing file, shows the same message.

@@ -662,11 +662,11 @@ Partial Public Class FM
 
 
     Private Sub cmdCalsanoHomePage_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdCalsanoHomePage.ItemClick
-        System.Diagnostics.Process.Start("http://www.product.example")
+        Com.ApriSito("http://www.product.example")
     End Sub
 
     Private Sub cmdCalsanoAcquista_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdCalsanoAcquista.ItemClick
-        System.Diagnostics.Process.Start("http://www.product.example/buynow.php")
+        Com.ApriSito("http://www.product.example/buynow.php")
     End Sub
 
     Private Sub cmdGettingStarted_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdGettingStarted.ItemClick
@@ -675,7 +675,7 @@ Partial Public Class FM
 
     Private Sub cmdControllaAggiornamenti_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdControllaAggiornamenti.ItemClick
         Dim ver As Version = My.Application.Info.Version
-        System.Diagnostics.Process.Start("http://www.product.example/check/version.php?&major=" & ver.Major & "&minor=" & ver.Minor & "&build=" & ver.Build)
+        Com.ApriSito("http://www.product.example/check/version.php?&major=" & ver.Major & "&minor=" & ver.Minor & "&build=" & ver.Build)
     End Sub
 
 

@@ -23,6 +23,6 @@ Public Class frmAbout
 
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Process.Start("http://www.calsano.com")
+        Com.ApriSito("http://www.calsano.com")
     End Sub
 End Class

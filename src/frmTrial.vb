@@ -28,11 +28,11 @@ Public Class frmTrial
   End Sub
 
   Private Sub cmdAcquista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAcquista.Click
-    Process.Start("http://www.vendor.example")
+    Com.ApriSito("http://www.vendor.example")
   End Sub
 
   Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-    Process.Start("http://www.vendor.example")
+    Com.ApriSito("http://www.vendor.example")
   End Sub
 
   Private Sub cmdChiave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChiave.Click

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Windows.Forms
 
 ''' <summary>The start: main window, trial bookkeeping, Start dialog.</summary>
@@ -24,6 +25,27 @@ Public Class AvvioTest
                    AlDialogo(Of frmStart)(Sub(d) d.cmdEsci.PerformClick())
                    Assert.Equal(DialogResult.Cancel, s.ShowDialog())
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControllaAggiornamentiPassaLIndirizzoConLaVersioneAXdgOpen()
+        ' A stand-in xdg-open first on PATH records the address it is handed.
+        Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
+        Dim registro = Path.Combine(cartella, "url")
+        File.WriteAllText(Path.Combine(cartella, "xdg-open"), $"#!/bin/sh{vbLf}echo ""$@"" > {registro}.tmp && mv {registro}.tmp {registro}{vbLf}")
+        Process.Start("chmod", "+x " & Path.Combine(cartella, "xdg-open")).WaitForExit()
+        Dim percorso = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", cartella & ":" & percorso)
+        Try
+            Esegui(Sub() Principale().cmdControllaAggiornamenti.PerformClick())
+            For i = 1 To 50
+                If File.Exists(registro) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal("http://www.product.example/check/version.php?&major=2&minor=1&build=0", File.ReadAllText(registro).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", percorso)
+        End Try
     End Sub
 
 End Class
