@@ -69,7 +69,7 @@ Module GF
     End Function
 
     Public Function NomeDemoFile() As String
-        Return Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Sycorax.ti9"
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Sycorax.ti9")
     End Function
 
     Public Function FileExists(ByVal FileFullPath As String) As Boolean
@@ -342,10 +342,10 @@ Module GF
     End Function
 
     ''' <summary>
-    ''' For "C:\a\b.ti9" this gives "b.ti9". With no backslash the whole string is returned.
+    ''' For "C:\a\b.ti9" or "/a/b.ti9" this gives "b.ti9". With no slash or backslash the whole string is returned.
     ''' </summary>
     Public Function NameOnlyFromFullPath(ByVal FileFullPath As String) As String
-        Dim pos As Integer = FileFullPath.LastIndexOfAny("\")
+        Dim pos As Integer = FileFullPath.LastIndexOfAny("\/")
         pos += 1
         Return FileFullPath.Substring(pos, Len(FileFullPath) - pos)
     End Function

@@ -299,6 +299,9 @@ Public Class frmCategorie
             dtVoci(Modo).Merge(DTDetail, False)
             dtVoci(Modo).AcceptChanges()
             dtVoci(Modo).EndLoadData()
+            ' Saved: the dialog's rows lose their Added/Deleted state, so a later Apply or OK sends only new edits.
+            DTMaster.AcceptChanges()
+            DTDetail.AcceptChanges()
         Else
             Dim sb As New System.Text.StringBuilder
             sb.Append("An error occurred when trying to update the database.")

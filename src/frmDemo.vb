@@ -20,7 +20,7 @@ Public Class frmDemo
     ''' Scratch database in the user's Documents folder. It is copied over GF.NomeDemoFile and then
     ''' deleted.
     ''' </summary>
-    Private NomeDemoFileTmp As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Sycorax.tmp"
+    Private NomeDemoFileTmp As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Sycorax.tmp")
 
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click

@@ -309,11 +309,11 @@ Public Class ButtonEdit
         Shown.Add(c)
     End Sub
 
-    ' ButtonPressed, the drop-down for a drop-down button of a popup editor, then ButtonClick.
+    ' ButtonPressed, the drop-down for the first or a drop-down button of a popup editor, then ButtonClick.
     Friend Sub Press(b As EditorButton)
         Dim e As New ButtonPressedEventArgs(b)
         Properties.OnButtonPressed(Me, e)
-        If TypeOf Me Is PopupBaseEdit AndAlso (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse Not [Enum].IsDefined(GetType(ButtonPredefines), b.Kind)) Then OpenPopup()
+        If TypeOf Me Is PopupBaseEdit AndAlso (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse Not [Enum].IsDefined(GetType(ButtonPredefines), b.Kind) OrElse b Is Properties.Buttons(0)) Then OpenPopup()
         RaiseEvent ButtonClick(Me, e)
         Properties.OnButtonClick(Me, e)
     End Sub
@@ -1162,6 +1162,16 @@ End Class
 Public Class XtraForm
     Inherits System.Windows.Forms.Form
     Public ReadOnly Property Appearance As New AppearanceObject()
+    ' Mono ignores Close on a disabled form, as every form is while a modal dialog shows; Windows
+    ' closes it. A view in a tab closed under a dialog (the demo dialog opening a file) closes here.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg <> &H10 OrElse Not IsMdiChild OrElse Enabled Then MyBase.WndProc(m) : Return
+        Dim e As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        OnFormClosing(e)
+        If e.Cancel Then Return
+        OnFormClosed(New FormClosedEventArgs(CloseReason.UserClosing))
+        Dispose()
+    End Sub
 End Class
 
 Public Class XtraMessageBox

@@ -77,24 +77,39 @@ Public Class CategorieSettimanaliTest
     End Sub
 
     <Fact>
-    Public Sub ApplicaSalvaLaVoceSpostataInUnAltraCategoria()
+    Public Sub ApplicaSalvaLaVoceSpostataInUnAltraCategoriaEOKSoloLeModificheSeguenti()
         NuovoFile()
         Esegui(Sub()
                    Sql("INSERT INTO CategorieCenter (Nome) VALUES ('Cantieri')")
                    Sql("INSERT INTO Center (Nome, IDCategoria, Attivo) VALUES ('Sede', 1, 1)")
                    GF.CaricaTabelle()
-                   ' Setup > Categories > Centres.
-                   Dialogo(Of frmCategorie)(AddressOf Principale().cmdCategorieCenter.PerformClick, Sub(c)
+                   Dim salvate As String = Nothing, chiuso As Boolean
+                   ' Setup > Categories > Centres: a new category and Sede moved, Apply; then Sede moved to the new one, OK.
+                   Dim testi = Messaggi(Sub() Dialogo(Of frmCategorie)(AddressOf Principale().cmdCategorieCenter.PerformClick, Sub(c)
                        Dim g = c.GridView1, h = Riga(g, "ID", 1)
+                       AlDialogo(Of frmNomeCategoria)(Sub(n)
+                                                          n.dxNomeCategoria.EditValue = "Uffici"
+                                                          n.cmdOK.PerformClick()
+                                                      End Sub)
+                       c.cmdNuovo.PerformClick()
                        g.FocusedRowHandle = h
                        c.cmdEspandiTutto.PerformClick()
                        Dim d = CType(g.GetDetailView(h, 0), DevExpress.XtraGrid.Views.Grid.GridView)
                        d.SetRowCellValue(Riga(d, "Nome", "Sede"), "IDCategoria", 2)
                        c.cmdApplica.PerformClick()
-                       c.cmdAnnulla.PerformClick()
-                   End Sub)
-                   Assert.Equal("Sede 2", Elenco("SELECT Nome, IDCategoria FROM Center"))
-                   Assert.Equal(2, CInt(Com.dtVoci(enModo.Center).Rows(0)("IDCategoria")))
+                       salvate = Elenco("SELECT Nome, IDCategoria FROM Center") & "|" & Com.dtVoci(enModo.Center).Rows(0)("IDCategoria").ToString
+                       h = Riga(g, "ID", 2)
+                       g.FocusedRowHandle = h
+                       d = CType(g.GetDetailView(h, 0), DevExpress.XtraGrid.Views.Grid.GridView)
+                       d.SetRowCellValue(Riga(d, "Nome", "Sede"), "IDCategoria", 3)
+                       c.cmdOK.PerformClick()
+                       chiuso = Not c.Visible
+                   End Sub))
+                   Assert.Equal("Sede 2|2", salvate)
+                   Assert.Empty(testi)
+                   Assert.True(chiuso)
+                   Assert.Equal("1 (non definito)|2 Cantieri|3 Uffici", Elenco("SELECT ID, Nome FROM CategorieCenter ORDER BY ID"))
+                   Assert.Equal("Sede 3", Elenco("SELECT Nome, IDCategoria FROM Center"))
                End Sub)
     End Sub
 

@@ -136,6 +136,42 @@ Public Class FileTest
                End Sub)
     End Sub
 
+    ''' <summary>Types the name into the next Save dialog and presses Save; Mono's dialog keeps its controls in private fields.</summary>
+    Private Shared Sub AlSalvataggio(nome As String)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
+                                If f Is Nothing Then Exit Sub
+                                tm.Stop()
+                                Dim fl = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                Dim d = f.GetType.GetField("owner", fl).GetValue(f)
+                                CType(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(d), ComboBox).Text = nome
+                                CType(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(d), Button).PerformClick()
+                            End Sub
+        tm.Start()
+    End Sub
+
+    <Fact>
+    Public Sub IlNomeDelFileDemoERiservatoEIlDemoSiRiconosceDalSuoPercorso()
+        Dim aperto = NuovoFile()
+        Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
+        Esegui(Sub()
+                   ' New File named as the demo is refused in any folder, and nothing is written.
+                   AlSalvataggio(Path.Combine(cartella, "sycorax.ti9"))
+                   Dim creato As Boolean = True
+                   Assert.Equal({"Calsano: The Sycorax name is reserved for the demo file"}, Messaggi(Sub() creato = GF.Nuovo()))
+                   Assert.False(creato)
+                   Assert.Empty(Directory.GetFiles(cartella))
+                   Assert.Equal(aperto, Com.CN.DataSource)
+                   ' The demo opened by its path, as Open Existing File gives it, is known as the demo and not remembered.
+                   Dim demo = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Sycorax.ti9")
+                   File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DBTemplate.ti_"), demo, True)
+                   Assert.True(GF.Apri(demo))
+                   Assert.True(GF.isDemoFile())
+                   Assert.Equal(aperto, Calsano.My.MySettings.Default.UltimoFileUsato)
+               End Sub)
+    End Sub
+
     ''' <summary>Open Demo File, the action done in its dialog; answers Yes to message boxes, closes others.</summary>
     Private Shared Function FileDemo(azione As Action(Of frmDemo)) As List(Of String)
         AlDialogo(Of frmDemo)(azione)
@@ -147,8 +183,11 @@ Public Class FileTest
         NuovoFile()
         Esegui(Sub()
                    If GF.FileExists(GF.NomeDemoFile) Then File.Delete(GF.NomeDemoFile)
+                   ' The dialog's file opens in one view tab, the other file's tab closed.
+                   Finestra()
                    Assert.Empty(FileDemo(Sub(d) d.cmdOK.PerformClick()))
                    Assert.True(GF.isDemoFile())
+                   Assert.Single(Principale().MdiChildren)
                    Assert.Equal("Sycorax", Com.Preferenze.Intestazione)
                    ' Employees, centres, expenses, absences, supplies: "(not defined)" and 9, 7, 3, 2, 5 categories; items.
                    Dim modi = [Enum].GetValues(GetType(enModo)).Cast(Of enModo)
@@ -174,6 +213,7 @@ Public Class FileTest
                    Dim prima = firma()
                    Assert.StartsWith("Generate new up-to-date demo file: ", Assert.Single(FileDemo(Sub(d) d.cmdGenera.PerformClick())))
                    Assert.True(GF.isDemoFile())
+                   Assert.Single(Principale().MdiChildren)
                    Assert.NotEqual(prima, firma())
                End Sub)
     End Sub
