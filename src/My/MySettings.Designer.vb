@@ -22,6 +22,15 @@ Namespace My
 #End If
 #End Region
         
+        'Mono writes a setting left on its default (or never read) as an empty value, which a String
+        'reads back as "": each value set to itself is written as it is.
+        Public Overrides Sub Save()
+            For Each v As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                v.PropertyValue = v.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+        
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 

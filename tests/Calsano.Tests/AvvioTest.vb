@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>The start: main window, trial bookkeeping, Start dialog.</summary>
+''' <summary>The start: main window, trial bookkeeping, Start dialog, settings kept for the next start.</summary>
 Public Class AvvioTest
 
     <Fact>
@@ -23,6 +23,28 @@ Public Class AvvioTest
                    Dim s As New frmStart
                    AlDialogo(Of frmStart)(Sub(d) d.cmdEsci.PerformClick())
                    Assert.Equal(DialogResult.Cancel, s.ShowDialog())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeImpostazioniSoloLetteSiSalvanoColLoroDefault()
+        Esegui(Sub()
+                   Dim s = Calsano.My.MySettingsProperty.Settings
+                   Assert.Equal("Caramel", s.PREF_SkinName)
+                   s.Save()
+                   ' The file Mono's settings provider has just written in HOME; removed at the end so
+                   ' that no later run starts from this run's settings.
+                   Dim f = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories).OrderBy(Function(x) IO.File.GetLastWriteTimeUtc(x)).Last()
+                   Try
+                       Dim vuote = From e In Xml.Linq.XDocument.Load(f).Descendants("setting")
+                                   Where e.Element("value").Value.Trim() = "" AndAlso CStr(s.Properties(e.Attribute("name").Value).DefaultValue) <> ""
+                                   Select e.Attribute("name").Value
+                       Assert.Empty(vuote)
+                       s.Reload()
+                       Assert.Equal("Caramel", s.PREF_SkinName)
+                   Finally
+                       IO.File.Delete(f)
+                   End Try
                End Sub)
     End Sub
 
