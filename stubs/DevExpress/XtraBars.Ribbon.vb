@@ -140,7 +140,7 @@ Public Class RibbonBarItems
             List.Add(i)
         Next
     End Sub
-    ' A removed item loses its links in the ribbon's pages and status bar.
+    ' A removed item loses its links in the ribbon's pages and status bar, also on a bar already built.
     Public Sub Remove(item As BarItem)
         List.Remove(item)
         Dim lists As New List(Of BarItemLinkCollection) From {owner.Toolbar.ItemLinks}
@@ -153,6 +153,7 @@ Public Class RibbonBarItems
                 l.Remove(k)
             Next
         Next
+        If owner.Created Then owner.ForceInitialize()
     End Sub
 End Class
 

@@ -120,8 +120,20 @@ Public Class PrintControl
             Case PrintingSystemCommand.Print : mPs.PrintDlg()
             Case PrintingSystemCommand.PrintDirect : mPs.PrintDoc().Print()
             Case PrintingSystemCommand.PageSetup
+                ' Mono's dialog converts margins as thousandths of an inch and keeps whole units: its margin boxes are filled
+                ' and read here as the program's Page Setup shows margins, in inches or millimetres (IsMetric) to two decimals.
                 Dim s As New PageSettings With {.Margins = CType(p.Margins.Clone(), Margins), .Landscape = p.Landscape, .PaperSize = p.Paper}
-                If New PageSetupDialog With {.PageSettings = s, .EnableMetric = True}.ShowDialog() = DialogResult.OK Then SetPage(s.Margins, s.Landscape, s.PaperSize)
+                Dim d As New PageSetupDialog With {.PageSettings = s, .EnableMetric = True}, k = If(IsMetric, 0.254, 0.01), m = {p.Margins.Left, p.Margins.Right, p.Margins.Top, p.Margins.Bottom}
+                Dim boxes = {"left", "right", "top", "bottom"}.Select(Function(n) GetType(PageSetupDialog).GetField("textbox_" & n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)).ToArray()
+                AddHandler CType(boxes(0), System.Windows.Forms.Control).FindForm().Load, Sub()
+                                                                                          For i = 0 To 3
+                                                                                              boxes(i).Text = CStr(Math.Round(m(i) * k, 2))
+                                                                                          Next
+                                                                                      End Sub
+                If d.ShowDialog() = DialogResult.OK Then
+                    m = boxes.Select(Function(b) CInt(b.Value / k)).ToArray()
+                    SetPage(New Margins(m(0), m(1), m(2), m(3)), s.Landscape, s.PaperSize)
+                End If
             Case PrintingSystemCommand.PageMargins
                 Pick({"Normal", "Narrow", "Wide", "Custom Margins..."}, Sub(i)
                                                                          If i = 3 Then ExecCommand(PrintingSystemCommand.PageSetup) Else SetPage({New Margins(100, 100, 100, 100), New Margins(50, 50, 50, 50), New Margins(200, 200, 100, 100)}(i), p.Landscape, p.Paper)

@@ -159,9 +159,12 @@ Public Class PrintingSystem
                                       last = If(some, pd.PrinterSettings.ToPage, Document.Pages.Count)
                                   End Sub
         ' A landscape page goes on portrait paper as a turned picture: Mono's printing misplaces texts on landscape
-        ' paper and under a turned drawing.
+        ' paper and under a turned drawing. Mono's printer draws lines in hundredths of an inch but places texts in
+        ' points: drawn in points scaled to hundredths, both sit where the preview shows them.
         AddHandler pd.PrintPage, Sub(s, e)
                                      Dim g = e.Graphics, st = g.Save(), sz = PageSettings.Size
+                                     g.PageUnit = GraphicsUnit.Point
+                                     g.ScaleTransform(0.72F, 0.72F)
                                      g.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
                                      If PageSettings.Landscape Then
                                          Using b As New Bitmap(sz.Width * 2, sz.Height * 2), bg = Graphics.FromImage(b)

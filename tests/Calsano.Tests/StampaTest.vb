@@ -90,14 +90,18 @@ Public Class StampaTest
     Public Sub LAnteprimaMostraIlDocumentoDellaVista()
         ConSettings(Sub()
             Imposta(1)
-            Dim v = CType(Tab(1), Consultazione), ps As PrintingSystem = Nothing
+            Dim v = CType(Tab(1), Consultazione), ps As PrintingSystem = Nothing, comandi As List(Of String) = Nothing
             AlDialogo(Of frmAnteprima)(Sub(a)
                 ps = a.PrintControl1.PrintingSystem
+                comandi = a.RibbonControl1.Controls.OfType(Of ToolStrip).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).Select(Function(x) x.Text).ToList()
                 a.Close()
             End Sub)
             ' Closing an unchanged preview asks nothing and shows the main window again.
             Assert.Empty(Messaggi(Sub() Principale().cmdAnteprima.PerformClick()))
             Assert.True(Principale().Visible)
+            ' The commands and groups that the preview removes are not on its ribbon.
+            Assert.Contains("Quick Print", comandi)
+            Assert.Empty(comandi.Intersect({"Open", "Save", "Options", "Find", "Header/Footer", "Scale", "Bookmarks", "Page Color", "Watermark", "Document", "Page Background"}))
             Assert.Equal({v.GridControl1}, Collegati(ps))
             Dim hf = CType(CType(ps.Links(0), CompositeLink).PageHeaderFooter, PageHeaderFooter)
             Assert.Equal({Com.Preferenze.Intestazione, "Period: " & v.IM.SottotitoloPERIODO, Nomi(1)}, hf.Header.Content.Cast(Of String))
@@ -163,13 +167,17 @@ Public Class StampaTest
     <Fact>
     Public Sub LAnteprimaChiedeESalvaIlFormatoCambiatoPerLaSuaVista()
         ConSettings(Sub()
+            Dim fattore = If(isMetric(), 0.254, 0.01)
             For i = 0 To 4
                 Imposta(i)
-                Dim v = Tab(i), ps As PrintingSystem = Nothing, testi As List(Of String) = Nothing, aperte As Boolean() = Nothing
+                Dim v = Tab(i), mostrato As String = Nothing, testi As List(Of String) = Nothing, aperte As Boolean() = Nothing
                 AlDialogo(Of frmAnteprima)(Sub(a)
-                    ps = a.PrintControl1.PrintingSystem
-                    ' The preview's page setup turns the page upright.
-                    Premi("DialogForm", "OK", Sub() a.cmdCustomMargins.PerformClick(), Sub(d) CType(d.Controls.Find("radio_portrait", True).Single(), RadioButton).Checked = True)
+                    ' The preview's page setup shows the margins as Page Setup shows them, keeps a typed one and turns the page upright.
+                    Premi("DialogForm", "OK", Sub() a.cmdCustomMargins.PerformClick(), Sub(d)
+                        mostrato = d.Controls.Find("textbox_left", True).Single().Text
+                        d.Controls.Find("textbox_left", True).Single().Text = CStr(250 * fattore)
+                        CType(d.Controls.Find("radio_portrait", True).Single(), RadioButton).Checked = True
+                    End Sub)
                     ' Cancel keeps the preview open (and the main window hidden); Yes keeps the settings for this view.
                     testi = Messaggi(Sub() a.Close())
                     aperte = {a.Visible, Principale().Visible}
@@ -178,7 +186,8 @@ Public Class StampaTest
                 Principale().cmdAnteprima.PerformClick()
                 Assert.Contains("Page settings for the " & Nomi(i) & " view have been modified.", testi.Single())
                 Assert.Equal({True, False}, aperte)
-                Salvati(i, ps.PageSettings.Margins)
+                Assert.Equal(CStr(Math.Round((i * 10 + 10) * fattore, 2)), mostrato)
+                Salvati(i, New Margins(250, i * 10 + 11, i * 10 + 12, i * 10 + 13))
                 v.Close()
             Next
         End Sub)
