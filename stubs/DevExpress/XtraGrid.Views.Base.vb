@@ -351,7 +351,8 @@ Public Class ColumnView
     Private Sub EndCell(sender As Object, e As DataGridViewCellEventArgs)
         Dim r = Grid.Rows(e.RowIndex), c = CType(Grid.Columns(e.ColumnIndex).Tag, GridColumn)
         Dim v = r.Cells(e.ColumnIndex).Value
-        If Equals(v, orig) Then Return
+        ' An empty cell left empty (Nothing, DBNull or "") is no change.
+        If Equals(v, orig) OrElse Convert.ToString(v) = "" AndAlso Convert.ToString(orig) = "" Then Return
         If TypeOf v Is String AndAlso v = "" Then v = DBNull.Value
         Try
             If c.UnboundType = UnboundColumnType.Decimal AndAlso TypeOf v Is String Then v = CDec(v)
@@ -385,7 +386,8 @@ Public Class ColumnView
         filling = True
         Grid.Rows.Clear()
         Grid.Columns.Clear()
-        Grid.SelectionMode = If(OptionsBehavior.Editable, DataGridViewSelectionMode.CellSelect, DataGridViewSelectionMode.FullRowSelect)
+        ' A GridView without MultiSelect selects its focused row (IsRowSelected): the grid highlights it whole.
+        Grid.SelectionMode = If(OptionsBehavior.Editable AndAlso (gv Is Nothing OrElse gv.OptionsSelection.MultiSelect), DataGridViewSelectionMode.CellSelect, DataGridViewSelectionMode.FullRowSelect)
         If gv IsNot Nothing Then
             Grid.ColumnHeadersVisible = gv.OptionsView.ShowColumnHeaders
             Grid.RowHeadersVisible = gv.OptionsView.ShowIndicator

@@ -73,6 +73,8 @@ Public Class XtraTabControl
     Friend Sub ShowPage(p As XtraTabPage)
         If Not p.PageVisible Then
             MyBase.TabPages.Remove(p)
+            ' Mono leaves hidden the page that takes the place of a removed selected one.
+            SelectedTab?.Show()
         ElseIf Not MyBase.TabPages.Contains(p) Then
             MyBase.TabPages.Insert(TabPages.Take(TabPages.IndexOf(p)).Count(Function(x) x.PageVisible), p)
         End If

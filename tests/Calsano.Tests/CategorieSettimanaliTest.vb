@@ -129,4 +129,38 @@ Public Class CategorieSettimanaliTest
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub UnGiornoConPiuRegistrazioniSiLeggeAncheSullaRigaSelezionata()
+        NuovoFile()
+        Dim d1 = Fz.InizioSettimana(Today).AddDays(1)
+        Esegui(Sub()
+                   Sql("INSERT INTO Dipendenti (Nome, Attivo) VALUES ('Anna', 1)")
+                   Sql("INSERT INTO Center (Nome, Attivo) VALUES ('Sede', 1)")
+                   ' Two entries of Anna at Sede on the week's second day: 3 and 4 hours.
+                   For Each ore In {3, 4}
+                       Sql("INSERT INTO Registrazioni (Tipo, Data, IDDipendente, IDCenter, Ore1, Presenze) VALUES ('P', ?, 1, 1, ?, ?)", d1, ore, ore)
+                   Next
+                   GF.CaricaTabelle()
+                   Dim testi As New List(Of String)
+                   ' Data Entry > Weekly Entries > Attendance.
+                   Dialogo(Of frmSettimanali)(AddressOf Principale().cmdPresenzeSettimanali.PerformClick, Sub(f)
+                       f.dxPrincipale1.EditValue = 1
+                       Application.DoEvents()
+                       f.BGridView1.FocusedRowHandle = 0
+                       Application.DoEvents()
+                       ' The day's sum and note cells of the focused row as drawn: their text shows when the cell has more than one colour.
+                       Dim dgv = f.GridControl1.Controls.OfType(Of DataGridView).Single
+                       Using b As New Drawing.Bitmap(dgv.Width, dgv.Height)
+                           dgv.DrawToBitmap(b, New Drawing.Rectangle(Drawing.Point.Empty, dgv.Size))
+                           For Each c In {f.colOre1G1, f.colNoteG1}
+                               Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn).Single(Function(x) x.Tag Is c).Index, 0, True)
+                               Dim colori = From x In Enumerable.Range(r.Left + 2, r.Width - 4) From y In Enumerable.Range(r.Top + 2, r.Height - 4) Select b.GetPixel(x, y)
+                               testi.Add(f.BGridView1.GetRowCellValue(0, c) & " " & (colori.Distinct.Count > 1))
+                           Next
+                       End Using
+                   End Sub)
+                   Assert.Equal({"7 True", "*** True"}, testi)
+               End Sub)
+    End Sub
+
 End Class

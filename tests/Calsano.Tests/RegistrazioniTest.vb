@@ -34,6 +34,57 @@ Public Class RegistrazioniTest
     End Sub
 
     <Fact>
+    Public Sub SoloAssenzeApronoLaGrigliaDelleAssenze()
+        FileDiProva()
+        Dim titolo As String = "", visibile As Boolean, righe As Integer
+        Esegui(Sub()
+                   AlDialogo(Of frmRegistrazioni)(
+                       Sub(d)
+                           Dim ed = Editor(d.XtraTabPageASS)
+                           titolo = d.Text : visibile = ed.GridControl1.Visible : righe = ed.GridView1.DataRowCount
+                           d.cmdAnnulla.PerformClick()
+                       End Sub)
+                   ' Entry 5 is Anna's absence: the Attendance tab, selected at first, is removed.
+                   Finestra().currVista.ModificaSelezionati("5")
+               End Sub)
+        Assert.Equal("Edit (Absences)", titolo)
+        Assert.True(visibile)
+        Assert.Equal(1, righe)
+    End Sub
+
+    <Fact>
+    Public Sub EntrareEUscireDaUnaCellaDellaNuovaRigaNonCambiaNulla()
+        FileDiProva()
+        Dim righe As Integer = -1
+        Esegui(Sub()
+                   AlDialogo(Of frmAggiungiRegistrazioni)(
+                       Sub(a)
+                           a.dxData.EditValue = #3/7/2024#
+                           AlDialogo(Of frmRegistrazioni)(
+                               Sub(d)
+                                   Dim ed = Editor(d.XtraTabPagePRE), g = ed.GridView1
+                                   ' A click into the new row's Date cell (it starts editing) and out again, without typing.
+                                   Dim dgv = ed.GridControl1.Controls.OfType(Of System.Windows.Forms.DataGridView).Single
+                                   dgv.CurrentCell = dgv.Rows(dgv.Rows.Count - 1).Cells(0)
+                                   dgv.BeginEdit(True)
+                                   System.Windows.Forms.Application.DoEvents()
+                                   dgv.CurrentCell = dgv.Rows(dgv.Rows.Count - 1).Cells(3)
+                                   righe = g.DataRowCount
+                                   ' Then typed in the new row, which takes the date given before Edit Mode.
+                                   g.SetRowCellValue(Integer.MinValue + 1, "IDDipendente", 3)
+                                   g.SetRowCellValue(g.FocusedRowHandle, "Ore1", 5)
+                                   d.cmdOK.PerformClick()
+                               End Sub)
+                           a.cmdModoGriglia.PerformClick()
+                       End Sub)
+                   ' Data Entry > Add > Attendance, then Edit Mode.
+                   Finestra().cmdAggiungiPresenze.PerformClick()
+                   Assert.Equal(0, righe)
+                   Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM Registrazioni WHERE ID>6 AND IDDipendente=3 AND Ore1=5 AND Data=?", #3/7/2024#)))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GeneraAggiungeUnaRigaPerGiornoDelPeriodo()
         FileDiProva()
         Dim avvisi As New List(Of String)
