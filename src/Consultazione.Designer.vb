@@ -28,6 +28,9 @@ Partial Class Consultazione
         Me.colNomeControparte = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colTipo = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colPresenze = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre1 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre3 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colAssenze = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colSpese = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colForniture = New DevExpress.XtraGrid.Columns.GridColumn
@@ -58,7 +61,7 @@ Partial Class Consultazione
         '
         'GridView1
         '
-        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colData, Me.colNomePrincipale, Me.colPrefixControparte, Me.colNomeControparte, Me.colTipo, Me.colPresenze, Me.colAssenze, Me.colSpese, Me.colForniture, Me.colNote})
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colData, Me.colNomePrincipale, Me.colPrefixControparte, Me.colNomeControparte, Me.colTipo, Me.colPresenze, Me.colOre1, Me.colOre2, Me.colOre3, Me.colAssenze, Me.colSpese, Me.colForniture, Me.colNote})
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsBehavior.Editable = False
@@ -102,6 +105,8 @@ Partial Class Consultazione
         '
         'colPresenze
         '
+        Me.colPresenze.DisplayFormat.FormatString = "n2"
+        Me.colPresenze.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colPresenze.FieldName = "Presenze"
         Me.colPresenze.Name = "colPresenze"
         Me.colPresenze.SummaryItem.DisplayFormat = "{0:n2}"
@@ -109,39 +114,78 @@ Partial Class Consultazione
         Me.colPresenze.Visible = True
         Me.colPresenze.VisibleIndex = 5
         '
+        'colOre1
+        '
+        Me.colOre1.DisplayFormat.FormatString = "n2"
+        Me.colOre1.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre1.FieldName = "Ore1"
+        Me.colOre1.Name = "colOre1"
+        Me.colOre1.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre1.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre1.Visible = True
+        Me.colOre1.VisibleIndex = 6
+        '
+        'colOre2
+        '
+        Me.colOre2.DisplayFormat.FormatString = "n2"
+        Me.colOre2.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre2.FieldName = "Ore2"
+        Me.colOre2.Name = "colOre2"
+        Me.colOre2.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre2.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre2.Visible = True
+        Me.colOre2.VisibleIndex = 7
+        '
+        'colOre3
+        '
+        Me.colOre3.DisplayFormat.FormatString = "n2"
+        Me.colOre3.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre3.FieldName = "Ore3"
+        Me.colOre3.Name = "colOre3"
+        Me.colOre3.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre3.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre3.Visible = True
+        Me.colOre3.VisibleIndex = 8
+        '
         'colAssenze
         '
+        Me.colAssenze.DisplayFormat.FormatString = "n2"
+        Me.colAssenze.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colAssenze.FieldName = "Assenze"
         Me.colAssenze.Name = "colAssenze"
         Me.colAssenze.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colAssenze.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colAssenze.Visible = True
-        Me.colAssenze.VisibleIndex = 6
+        Me.colAssenze.VisibleIndex = 9
         '
         'colSpese
         '
+        Me.colSpese.DisplayFormat.FormatString = "n2"
+        Me.colSpese.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colSpese.FieldName = "Spese"
         Me.colSpese.Name = "colSpese"
         Me.colSpese.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colSpese.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colSpese.Visible = True
-        Me.colSpese.VisibleIndex = 7
+        Me.colSpese.VisibleIndex = 10
         '
         'colForniture
         '
+        Me.colForniture.DisplayFormat.FormatString = "n2"
+        Me.colForniture.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colForniture.FieldName = "Forniture"
         Me.colForniture.Name = "colForniture"
         Me.colForniture.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colForniture.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colForniture.Visible = True
-        Me.colForniture.VisibleIndex = 8
+        Me.colForniture.VisibleIndex = 11
         '
         'colNote
         '
         Me.colNote.FieldName = "Note"
         Me.colNote.Name = "colNote"
         Me.colNote.Visible = True
-        Me.colNote.VisibleIndex = 9
+        Me.colNote.VisibleIndex = 12
         '
         'RibbonControl1
         '
@@ -258,6 +302,9 @@ Partial Class Consultazione
     Friend WithEvents colNomeControparte As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colTipo As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colPresenze As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre3 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colAssenze As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colSpese As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colForniture As DevExpress.XtraGrid.Columns.GridColumn

@@ -75,25 +75,35 @@ Public Class Consultazione
         colNomeControparte.Caption = My.Resources.s_NOMECONTROPARTE
         colTipo.Caption = My.Resources.s_SERIE
         colPresenze.Caption = My.Resources.s_PRESENZE & " " & Preferenze.SimboloOre
+        colOre1.Caption = Preferenze.TipoOre1
+        colOre2.Caption = Preferenze.TipoOre2
+        colOre3.Caption = Preferenze.TipoOre3
         colAssenze.Caption = My.Resources.s_ASSENZE & " " & Preferenze.SimboloOre
         colSpese.Caption = My.Resources.s_SPESE & " " & Preferenze.SimboloValuta
         colForniture.Caption = My.Resources.s_FORNITURE & " " & Preferenze.SimboloValuta
         colNote.Caption = My.Resources.s_NOTE
 
-        colPresenze.Visible = IM.Serie.Presenze
+        colPresenze.Visible = IM.Serie.Presenze And IM.Presenze.Raggruppate
+        colOre1.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore1)
+        colOre2.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore2)
+        colOre3.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore3)
         colAssenze.Visible = IM.Serie.Assenze
         colSpese.Visible = IM.Serie.Spese
         colForniture.Visible = IM.Serie.Forniture
 
+        ' Each group row carries the sums of its rows, as the footer does.
+        GridView1.GroupSummary.Clear()
+        For Each c As DevExpress.XtraGrid.Columns.GridColumn In New DevExpress.XtraGrid.Columns.GridColumn() {colPresenze, colOre1, colOre2, colOre3, colAssenze, colSpese, colForniture}
+            GridView1.GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem With {.FieldName = c.FieldName, .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:n2}"})
+        Next
+
         ' Counterpart type first, then the item, so each item's subtotal sits inside its type.
+        ' Without Rows only the group rows and the footer show.
         GridView1.ClearGrouping()
         If IM.Opzioni.Consultazione.RaggruppaTipo Then colPrefixControparte.Group()
         If IM.Opzioni.Consultazione.SubTotali Then colNomePrincipale.Group()
-        If IM.Opzioni.Consultazione.MostraRighe Then
-            GridView1.ExpandAllGroups()
-        Else
-            GridView1.CollapseAllGroups()
-        End If
+        GridView1.OptionsView.ShowDataRows = IM.Opzioni.Consultazione.MostraRighe
+        GridView1.ExpandAllGroups()
         GridView1.RefreshData()
     End Sub
 

@@ -25,6 +25,9 @@ Partial Class TopValues
         Me.colPosizione = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colNomePrincipale = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colPresenze = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre1 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.colOre3 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colAssenze = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colSpese = New DevExpress.XtraGrid.Columns.GridColumn
         Me.colForniture = New DevExpress.XtraGrid.Columns.GridColumn
@@ -47,7 +50,7 @@ Partial Class TopValues
         '
         'GridView1
         '
-        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colPosizione, Me.colNomePrincipale, Me.colPresenze, Me.colAssenze, Me.colSpese, Me.colForniture})
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colPosizione, Me.colNomePrincipale, Me.colPresenze, Me.colOre1, Me.colOre2, Me.colOre3, Me.colAssenze, Me.colSpese, Me.colForniture})
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsBehavior.Editable = False
@@ -71,6 +74,8 @@ Partial Class TopValues
         '
         'colPresenze
         '
+        Me.colPresenze.DisplayFormat.FormatString = "n2"
+        Me.colPresenze.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colPresenze.FieldName = "Presenze"
         Me.colPresenze.Name = "colPresenze"
         Me.colPresenze.SummaryItem.DisplayFormat = "{0:n2}"
@@ -78,32 +83,71 @@ Partial Class TopValues
         Me.colPresenze.Visible = True
         Me.colPresenze.VisibleIndex = 2
         '
+        'colOre1
+        '
+        Me.colOre1.DisplayFormat.FormatString = "n2"
+        Me.colOre1.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre1.FieldName = "Ore1"
+        Me.colOre1.Name = "colOre1"
+        Me.colOre1.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre1.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre1.Visible = True
+        Me.colOre1.VisibleIndex = 3
+        '
+        'colOre2
+        '
+        Me.colOre2.DisplayFormat.FormatString = "n2"
+        Me.colOre2.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre2.FieldName = "Ore2"
+        Me.colOre2.Name = "colOre2"
+        Me.colOre2.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre2.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre2.Visible = True
+        Me.colOre2.VisibleIndex = 4
+        '
+        'colOre3
+        '
+        Me.colOre3.DisplayFormat.FormatString = "n2"
+        Me.colOre3.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.colOre3.FieldName = "Ore3"
+        Me.colOre3.Name = "colOre3"
+        Me.colOre3.SummaryItem.DisplayFormat = "{0:n2}"
+        Me.colOre3.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        Me.colOre3.Visible = True
+        Me.colOre3.VisibleIndex = 5
+        '
         'colAssenze
         '
+        Me.colAssenze.DisplayFormat.FormatString = "n2"
+        Me.colAssenze.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colAssenze.FieldName = "Assenze"
         Me.colAssenze.Name = "colAssenze"
         Me.colAssenze.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colAssenze.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colAssenze.Visible = True
-        Me.colAssenze.VisibleIndex = 3
+        Me.colAssenze.VisibleIndex = 6
         '
         'colSpese
         '
+        Me.colSpese.DisplayFormat.FormatString = "n2"
+        Me.colSpese.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colSpese.FieldName = "Spese"
         Me.colSpese.Name = "colSpese"
         Me.colSpese.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colSpese.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colSpese.Visible = True
-        Me.colSpese.VisibleIndex = 4
+        Me.colSpese.VisibleIndex = 7
         '
         'colForniture
         '
+        Me.colForniture.DisplayFormat.FormatString = "n2"
+        Me.colForniture.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.colForniture.FieldName = "Forniture"
         Me.colForniture.Name = "colForniture"
         Me.colForniture.SummaryItem.DisplayFormat = "{0:n2}"
         Me.colForniture.SummaryItem.SummaryType = DevExpress.Data.SummaryItemType.Sum
         Me.colForniture.Visible = True
-        Me.colForniture.VisibleIndex = 5
+        Me.colForniture.VisibleIndex = 8
         '
         'RibbonControl1
         '
@@ -161,6 +205,9 @@ Partial Class TopValues
     Friend WithEvents colPosizione As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colNomePrincipale As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colPresenze As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colOre3 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colAssenze As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colSpese As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents colForniture As DevExpress.XtraGrid.Columns.GridColumn

@@ -47,7 +47,7 @@ Public Class TopValues
     ''' </summary>
     Private Sub Imposta()
         DT.DefaultView.RowFilter = IM.Serie.StringaFiltroTipo
-        Dim Serie() As String = {"Presenze", "Assenze", "Spese", "Forniture"}
+        Dim Serie() As String = {"Presenze", "Ore1", "Ore2", "Ore3", "Assenze", "Spese", "Forniture"}
 
         DTTop = New DataTable
         DTTop.Columns.Add("ID", GetType(Integer))
@@ -78,7 +78,8 @@ Public Class TopValues
         If IM.Serie.Forniture Then Ordine = "Forniture DESC"
         If IM.Serie.Spese Then Ordine = "Spese DESC"
         If IM.Serie.Assenze Then Ordine = "Assenze DESC"
-        If IM.Serie.Presenze Then Ordine = "Presenze DESC"
+        ' Attendance ranks by the hours the Attendance Filter shows first (Ore1 when Detailed).
+        If IM.Serie.Presenze Then Ordine = IIf(IM.Presenze.Raggruppate, "Presenze", IIf(IM.Presenze.Ore2, "Ore2", IIf(IM.Presenze.Ore3, "Ore3", "Ore1"))) & " DESC"
         Dim Posizione As Integer = 0
         For Each R As DataRow In DTTop.Select("", Ordine)
             Posizione += 1
@@ -88,10 +89,16 @@ Public Class TopValues
 
         colNomePrincipale.Caption = EnumToString(GetType(Enumeratori.enModo), IM.Modo)
         colPresenze.Caption = My.Resources.s_PRESENZE & " " & Preferenze.SimboloOre
+        colOre1.Caption = Preferenze.TipoOre1
+        colOre2.Caption = Preferenze.TipoOre2
+        colOre3.Caption = Preferenze.TipoOre3
         colAssenze.Caption = My.Resources.s_ASSENZE & " " & Preferenze.SimboloOre
         colSpese.Caption = My.Resources.s_SPESE & " " & Preferenze.SimboloValuta
         colForniture.Caption = My.Resources.s_FORNITURE & " " & Preferenze.SimboloValuta
-        colPresenze.Visible = IM.Serie.Presenze
+        colPresenze.Visible = IM.Serie.Presenze And IM.Presenze.Raggruppate
+        colOre1.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore1)
+        colOre2.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore2)
+        colOre3.Visible = IM.Serie.Presenze And (IM.Presenze.Dettagliate Or IM.Presenze.Ore3)
         colAssenze.Visible = IM.Serie.Assenze
         colSpese.Visible = IM.Serie.Spese
         colForniture.Visible = IM.Serie.Forniture

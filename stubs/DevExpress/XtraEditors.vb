@@ -953,6 +953,17 @@ Public Class ListBoxControl
         End Get
     End Property
 
+    ' Setting the index makes that item the only selection (a multi-select ListBox adds it).
+    Public Shadows Property SelectedIndex As Integer
+        Get
+            Return MyBase.SelectedIndex
+        End Get
+        Set(value As Integer)
+            ClearSelected()
+            MyBase.SelectedIndex = value
+        End Set
+    End Property
+
     Public Property SortOrder As SortOrder
         Get
             Return If(Sorted, SortOrder.Ascending, SortOrder.None)
@@ -1162,6 +1173,11 @@ End Class
 Public Class XtraForm
     Inherits System.Windows.Forms.Form
     Public ReadOnly Property Appearance As New AppearanceObject()
+    ' A form this one owns (a message box) that leaves asks for no layout here: at exit the finalizer
+    ' disposes that form, when this form's pictures (LabelControl.Appearance.Image) may be freed.
+    Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+        If levent.AffectedComponent Is Me OrElse Not TypeOf levent.AffectedComponent Is Form Then MyBase.OnLayout(levent)
+    End Sub
 End Class
 
 Public Class XtraMessageBox

@@ -29,6 +29,7 @@ Public Class GridColumn
         End Set
     End Property
     Public Property ColumnEdit As RepositoryItem
+    Public ReadOnly Property DisplayFormat As New FormatInfo()
     Public Property FieldName As String
     Public Property Name As String
     Public ReadOnly Property OptionsColumn As New OptionsColumn()

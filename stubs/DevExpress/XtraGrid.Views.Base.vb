@@ -59,16 +59,17 @@ End Class
 
 Public Delegate Sub CellValueChangedEventHandler(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
 
-' A group of data rows sharing one value of the grouping column.
+' A group of data rows sharing the values of the grouping columns down to its Level; Value joins
+' those values (a subgroup's value holds its parent's, so each group is told apart).
 Friend Class Grp
-    Public Value As Object, First As Integer, Count As Integer
+    Public Value As Object, First As Integer, Count As Integer, Level As Integer
 End Class
 
 ' The data of a view: row handles 0..DataRowCount-1 are the bound list's rows in the view's order
-' (grouped, then sorted); group rows have handles -1, -2, ... The rows are shown in a DataGridView
-' (unbound: its rows carry the DataRow, a Grp or, for the footer, the DataGridView itself as Tag),
-' refilled after the data or the layout change; the model is rebuilt on demand, so the program
-' always reads the current data.
+' (grouped, then sorted); group rows have handles -1, -2, ..., each group before its subgroups.
+' The rows are shown in a DataGridView (unbound: its rows carry the DataRow, a Grp or, for the
+' footer, the DataGridView itself as Tag), refilled after the data or the layout change; the model
+' is rebuilt on demand, so the program always reads the current data.
 Public Class ColumnView
     Inherits DevExpress.XtraGrid.Views.Base.BaseView
     Friend Const NoRow As Integer = Integer.MinValue, NewItem As Integer = NoRow + 1
@@ -80,7 +81,7 @@ Public Class ColumnView
     Friend Rows As New List(Of Object), Groups As New List(Of Grp), Open As New HashSet(Of Object)
     Private idx As New Dictionary(Of Object, Integer)
     Private dirty, need, posted, filling, loading As Boolean
-    Friend GroupCol As GridColumn, MasterKey As Object
+    Friend GroupCols As New List(Of GridColumn), MasterKey As Object
     Private fk As Object, ed As BaseEdit, edH As Integer, edC As GridColumn, orig As Object
     Private Shared ReadOnly Cmp As IComparer(Of Object) = Comparer(Of Object).Create(AddressOf Compare)
     Private ReadOnly Shown As New Dictionary(Of RepositoryItem, BaseEdit)
@@ -123,8 +124,7 @@ Public Class ColumnView
         If Not dirty Then Return
         dirty = False
         Dim items As IEnumerable(Of Object) = If(lst Is Nothing, New Object() {}, lst.Cast(Of Object)())
-        Dim keys As New List(Of GridColumn)
-        If GroupCol IsNot Nothing Then keys.Add(GroupCol)
+        Dim keys As New List(Of GridColumn)(GroupCols)
         If TypeOf Me Is GridView Then keys.AddRange(CType(Me, GridView).SortInfo.Select(Function(s) s.Column))
         Dim q As IOrderedEnumerable(Of Object) = Nothing
         For Each c In keys
@@ -133,12 +133,15 @@ Public Class ColumnView
         Next
         Rows = If(q, items).ToList()
         idx.Clear() : Groups.Clear()
+        Dim cur(GroupCols.Count - 1) As Grp
         For i = 0 To Rows.Count - 1
             idx(Key(Rows(i))) = i
-            If GroupCol Is Nothing Then Continue For
-            Dim v = Field(Rows(i), GroupCol.FieldName)
-            If Groups.Count = 0 OrElse Not Equals(Groups.Last.Value, v) Then Groups.Add(New Grp With {.Value = v, .First = i})
-            Groups.Last.Count += 1
+            Dim v = ""
+            For l = 0 To GroupCols.Count - 1
+                v &= ChrW(1) & Convert.ToString(Field(Rows(i), GroupCols(l).FieldName))
+                If cur(l) Is Nothing OrElse Not Equals(cur(l).Value, v) Then cur(l) = New Grp With {.Value = v, .First = i, .Level = l} : Groups.Add(cur(l))
+                cur(l).Count += 1
+            Next
         Next
     End Sub
     Private Shared Function Compare(a As Object, b As Object) As Integer
@@ -395,6 +398,7 @@ Public Class ColumnView
         End If
         For Each c In VisibleCols()
             Grid.Columns.Add(New DataGridViewTextBoxColumn With {.HeaderText = If(c.OptionsColumn.ShowCaption, c.Caption, ""), .Tag = c, .Width = Math.Max(c.W, 5),
+                .DefaultCellStyle = New DataGridViewCellStyle With {.Format = c.DisplayFormat.FormatString},
                 .FillWeight = Math.Max(c.W, 5), .AutoSizeMode = If(c.OptionsColumn.FixedWidth, DataGridViewAutoSizeColumnMode.None, DataGridViewAutoSizeColumnMode.NotSet),
                 .SortMode = DataGridViewColumnSortMode.NotSortable, .ReadOnly = Not (OptionsBehavior.Editable AndAlso c.OptionsColumn.AllowEdit)})
         Next
@@ -402,16 +406,20 @@ Public Class ColumnView
         Dim nip = If(gv IsNot Nothing AndAlso OptionsBehavior.Editable, gv.OptionsView.NewItemRowPosition, NewItemRowPosition.None)
         If Grid.Columns.Count > 0 Then
             If nip = NewItemRowPosition.Top Then AddRow(NewRow)
-            If GroupCol Is Nothing Then
+            ' A group shows when its parent is open; the data rows show, unless hidden, in the open
+            ' groups of the last level.
+            Dim data = gv Is Nothing OrElse gv.OptionsView.ShowDataRows, vis(GroupCols.Count) As Boolean
+            vis(0) = True
+            If GroupCols.Count = 0 AndAlso data Then
                 For Each x In Rows : AddRow(Key(x)) : Next
-            Else
-                For Each g In Groups
-                    AddRow(g)
-                    If Open.Contains(g.Value) Then
-                        For i = g.First To g.First + g.Count - 1 : AddRow(Key(Rows(i))) : Next
-                    End If
-                Next
             End If
+            For Each g In Groups
+                If vis(g.Level) Then AddRow(g)
+                vis(g.Level + 1) = vis(g.Level) AndAlso Open.Contains(g.Value)
+                If vis(g.Level + 1) AndAlso data AndAlso g.Level = GroupCols.Count - 1 Then
+                    For i = g.First To g.First + g.Count - 1 : AddRow(Key(Rows(i))) : Next
+                End If
+            Next
             If nip = NewItemRowPosition.Bottom Then AddRow(NewRow)
             If gv IsNot Nothing AndAlso gv.OptionsView.ShowFooter Then AddRow(Grid)
         End If
@@ -435,24 +443,30 @@ Public Class ColumnView
             .SelectionBackColor = SystemColors.Control, .SelectionForeColor = SystemColors.ControlText}
         ShowRow(r)
     End Sub
-    ' Puts the current values in a grid row (for the footer, the sums of the columns that have one).
+    ' Puts the current values in a grid row: for the footer, the sums of the columns that have one;
+    ' for a group row, its value and count in the first cell and its sums (GridView.GroupSummary)
+    ' under the columns of their fields.
     Private Sub ShowRow(r As DataGridViewRow)
-        Dim h = HandleOf(r.Tag)
+        Dim h = HandleOf(r.Tag), g = TryCast(r.Tag, Grp), gv = TryCast(Me, GridView)
         For Each cell As DataGridViewCell In r.Cells
             Dim c = CType(Grid.Columns(cell.ColumnIndex).Tag, GridColumn)
             If r.Tag Is Grid Then
-                If Not c.SummaryItem.Used Then Continue For
-                Dim s As Double = 0
-                For i = 0 To Rows.Count - 1
-                    Dim v = GetRowCellValue(i, c)
-                    If IsNumeric(v) Then s += CDbl(v)
-                Next
-                cell.Value = String.Format(If(c.SummaryItem.DisplayFormat, "{0}"), s)
+                If c.SummaryItem.Used Then cell.Value = String.Format(If(c.SummaryItem.DisplayFormat, "{0}"), Sum(c, 0, Rows.Count))
+            ElseIf g IsNot Nothing Then
+                Dim s = gv?.GroupSummary.FirstOrDefault(Function(x) x.FieldName = c.FieldName)
+                If cell.ColumnIndex = 0 Then cell.Value = DisplayText(GroupCols(g.Level), Field(Rows(g.First), GroupCols(g.Level).FieldName)) & " (" & g.Count & ")"
+                If s IsNot Nothing Then cell.Value = String.Format(If(s.DisplayFormat, "{0}"), Sum(c, g.First, g.Count))
             ElseIf h >= 0 Then
                 cell.Value = GetRowCellValue(h, c)
             End If
         Next
     End Sub
+    Private Function Sum(c As GridColumn, first As Integer, count As Integer) As Double
+        For i = first To first + count - 1
+            Dim v = GetRowCellValue(i, c)
+            If IsNumeric(v) Then Sum += CDbl(v)
+        Next
+    End Function
     ' A value as the column's editor shows it (a lookup shows the display member).
     Friend Function DisplayText(c As GridColumn, v As Object) As String
         Dim ri = c.ColumnEdit, x As BaseEdit = Nothing
@@ -472,14 +486,22 @@ Public Class ColumnView
         gv.DrawCell(New RowCellCustomDrawEventArgs With {.Appearance = a, .Column = c, .RowHandle = HandleOf(r.Tag)})
         e.CellStyle.Font = a.Font : e.CellStyle.ForeColor = a.ForeColor : e.CellStyle.BackColor = a.BackColor
     End Sub
-    ' A group row is drawn across the whole row; a click on it opens or closes the group, a click
-    ' on an editable cell starts editing, a double click on a master row opens its details.
+    ' A group row is drawn across the whole row, its text indented by its level up to its first sum;
+    ' a click on it opens or closes the group, a click on an editable cell starts editing, a double
+    ' click on a master row opens its details.
     Private Sub PaintGroup(sender As Object, e As DataGridViewRowPostPaintEventArgs)
-        Dim g = TryCast(Grid.Rows(e.RowIndex).Tag, Grp)
+        Dim r = Grid.Rows(e.RowIndex), g = TryCast(r.Tag, Grp), b = e.RowBounds
         If g Is Nothing Then Return
-        e.Graphics.FillRectangle(SystemBrushes.Control, e.RowBounds)
+        e.Graphics.FillRectangle(SystemBrushes.Control, b)
+        b.X += 16 * g.Level : b.Width -= 16 * g.Level
         Using f As New Font(Grid.Font, FontStyle.Bold)
-            TextRenderer.DrawText(e.Graphics, If(Open.Contains(g.Value), "- ", "+ ") & DisplayText(GroupCol, g.Value) & " (" & g.Count & ")", f, e.RowBounds,
+            For Each cell As DataGridViewCell In r.Cells
+                Dim cb = Grid.GetCellDisplayRectangle(cell.ColumnIndex, e.RowIndex, False)
+                If cell.ColumnIndex = 0 OrElse cell.Value Is Nothing OrElse cb.Width = 0 Then Continue For
+                TextRenderer.DrawText(e.Graphics, cell.Value, f, cb, SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+                b.Width = Math.Min(b.Width, cb.Left - b.Left)
+            Next
+            TextRenderer.DrawText(e.Graphics, If(Open.Contains(g.Value), "- ", "+ ") & r.Cells(0).Value, f, b,
                 SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
         End Using
     End Sub
@@ -517,8 +539,14 @@ Public Class ColumnView
         Dim dc = Grid.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.Tag Is c)
         Return If(dc Is Nothing, c.W, dc.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True))
     End Function
+    ' Groups by one more column (Nothing: by none).
     Friend Sub SetGroup(c As GridColumn)
-        GroupCol = c : RefreshData()
+        If c Is Nothing Then
+            GroupCols.Clear()
+        ElseIf Not GroupCols.Contains(c) Then
+            GroupCols.Add(c)
+        End If
+        RefreshData()
     End Sub
 
     Public Event CellValueChanged As CellValueChangedEventHandler

@@ -79,6 +79,8 @@ Public Class GridOptionsView
     Public Property GroupDrawMode As GroupDrawMode
     Public Property NewItemRowPosition As NewItemRowPosition
     Public Property ShowColumnHeaders As Boolean = True
+    ' False shows the group rows and the footer without the data rows.
+    Public Property ShowDataRows As Boolean = True
     Public Property ShowFooter As Boolean
     Public Property ShowGroupPanel As Boolean
     Public Property ShowHorzLines As Boolean
@@ -86,9 +88,9 @@ Public Class GridOptionsView
     Public Property ShowVertLines As Boolean
 End Class
 
-' A table view: grouping by one column (GridColumn.Group), sorting (SortInfo), a footer with sums
-' and, for the main view of a grid with a level tree, master rows whose details show in a second
-' grid below (GridControl.ShowDetail).
+' A table view: grouping by columns (GridColumn.Group) with sums in the group rows (GroupSummary),
+' sorting (SortInfo), a footer with sums and, for the main view of a grid with a level tree, master
+' rows whose details show in a second grid below (GridControl.ShowDetail).
 Public Class GridView
     Inherits DevExpress.XtraGrid.Views.Base.ColumnView
     Public ReadOnly Property Appearance As New GridViewAppearances()
@@ -97,10 +99,11 @@ Public Class GridView
     Public Property FocusRectStyle As DrawFocusRectStyle
     Public ReadOnly Property GroupCount As Integer
         Get
-            Return If(GroupCol Is Nothing, 0, 1)
+            Return GroupCols.Count
         End Get
     End Property
     Public Property GroupFormat As String
+    Public ReadOnly Property GroupSummary As New Collection(Of GridGroupSummaryItem)()
     Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization()
     Public ReadOnly Property OptionsDetail As New GridOptionsDetail()
     Public ReadOnly Property OptionsMenu As New GridOptionsMenu()

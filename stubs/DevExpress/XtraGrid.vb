@@ -112,6 +112,12 @@ Public Class GridControl
     End Sub
 End Class
 
+' A group row's summary, shown under the column of the same field.
+Public Class GridGroupSummaryItem
+    Inherits DevExpress.XtraGrid.Columns.GridSummaryItem
+    Public Property FieldName As String
+End Class
+
 Public Class GridLevelNode
     Public Property LevelTemplate As BaseView
     Public Property RelationName As String

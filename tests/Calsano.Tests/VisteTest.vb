@@ -1,3 +1,5 @@
+Imports System.Windows.Forms
+
 ''' <summary>The Query (Consultazione) and Top Values views on the test file's entries.</summary>
 Public Class VisteTest
 
@@ -18,6 +20,13 @@ Public Class VisteTest
         Return Enumerable.Range(0, g.DataRowCount).Select(Function(i) String.Join(" ", campi.Select(Function(c) g.GetRowCellValue(i, c)))).ToArray
     End Function
 
+    ''' <summary>The rows the grid shows (groups and footer too), their filled cells separated by spaces.</summary>
+    Private Shared Function Mostrate(g As DevExpress.XtraGrid.GridControl) As String()
+        Application.DoEvents()
+        Return g.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow).Select(
+            Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)).Where(Function(t) t <> ""))).ToArray
+    End Function
+
     <Fact>
     Public Sub ConsultazioneMostraLeRegistrazioniDelleVociNelPeriodo()
         FileDiProva()
@@ -33,6 +42,35 @@ Public Class VisteTest
                    Assert.Equal(#3/4/2024#.ToLongDateString, g.GetRowCellValue(0, "DataTesto"))
                    v.cmdSubTotali.PerformClick()
                    Assert.Equal(1, g.GroupCount)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConsultazioneMostraISubtotaliDiOgniVoceDentroIlTipo()
+        FileDiProva()
+        Esegui(Sub()
+                   Dim v = CType(Apri(AddressOf Principale().NuovaTabCON, 1, 3), Consultazione)
+                   v.cmdRaggruppa.PerformClick() : v.cmdSubTotali.PerformClick() : v.cmdGriglia.PerformClick()
+                   Assert.Equal({"Absence (1) 0.00 8.00", "Anna (1) 0.00 8.00", "Job (3) 22.00 0.00", "Anna (2) 12.00 0.00", "Carla (1) 10.00 0.00", "22.00 8.00"}, Mostrate(v.GridControl1))
+                   ' Without grouping, only the footer.
+                   v.cmdRaggruppa.PerformClick() : v.cmdSubTotali.PerformClick()
+                   Assert.Equal({"22.00 8.00"}, Mostrate(v.GridControl1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConsultazioneETopValuesMostranoLeOreDelFiltroPresenze()
+        FileDiProva()
+        Esegui(Sub()
+                   Sql("UPDATE Registrazioni SET Ore1 = 2 WHERE IDDipendente = 1 AND Tipo = 'P'")
+                   Dim t = CType(Apri(AddressOf Principale().NuovaTabTOP, 1, 2, 3), TopValues)
+                   t.cmdPresenze.EditValue = enPresenze.Ore1
+                   Assert.Equal({"1 Carla 10.00 0.00", "2 Bruno 6.00 0.00", "3 Anna 4.00 8.00", "20.00 8.00"}, Mostrate(t.GridControl1))
+                   ' A new Query view takes the saved choice.
+                   Dim c = CType(Apri(AddressOf Principale().NuovaTabCON, 1), Consultazione)
+                   Assert.Equal("4.00 8.00", Mostrate(c.GridControl1).Last)
+                   ' Back to Grouped, which the other tests expect.
+                   c.cmdPresenze.EditValue = enPresenze.Raggruppate
                End Sub)
     End Sub
 
