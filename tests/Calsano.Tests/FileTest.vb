@@ -136,30 +136,19 @@ Public Class FileTest
                End Sub)
     End Sub
 
-    ''' <summary>Types the name into the next Save dialog and presses Save; Mono's dialog keeps its controls in private fields.</summary>
-    Private Shared Sub AlSalvataggio(nome As String)
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name = "DialogForm")
-                                If f Is Nothing Then Exit Sub
-                                tm.Stop()
-                                Dim fl = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                Dim d = f.GetType.GetField("owner", fl).GetValue(f)
-                                CType(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(d), ComboBox).Text = nome
-                                CType(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(d), Button).PerformClick()
-                            End Sub
-        tm.Start()
-    End Sub
-
     <Fact>
     Public Sub IlNomeDelFileDemoERiservatoEIlDemoSiRiconosceDalSuoPercorso()
         Dim aperto = NuovoFile()
         Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
         Esegui(Sub()
                    ' New File named as the demo is refused in any folder, and nothing is written.
-                   AlSalvataggio(Path.Combine(cartella, "sycorax.ti9"))
-                   Dim creato As Boolean = True
-                   Assert.Equal({"Calsano: The Sycorax name is reserved for the demo file"}, Messaggi(Sub() creato = GF.Nuovo()))
+                   ' Mono's Save dialog keeps its file name box in a private field of its FileDialog.
+                   Dim creato As Boolean = True, fl = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   Dim testi = Messaggi(Sub() Premi("DialogForm", "Save", Sub() creato = GF.Nuovo(), Sub(d)
+                       Dim fd = d.GetType.GetField("owner", fl).GetValue(d)
+                       CType(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(fd), ComboBox).Text = Path.Combine(cartella, "sycorax.ti9")
+                   End Sub))
+                   Assert.Equal({"Calsano: The Sycorax name is reserved for the demo file"}, testi)
                    Assert.False(creato)
                    Assert.Empty(Directory.GetFiles(cartella))
                    Assert.Equal(aperto, Com.CN.DataSource)

@@ -71,21 +71,6 @@ Public Class StampaTest
         Next
     End Sub
 
-    ''' <summary>Runs apri; a form it shows whose type name holds tipo gets azione, then a click on its button pulsante.</summary>
-    Private Shared Sub Premi(tipo As String, pulsante As String, apri As Action, Optional azione As Action(Of Form) = Nothing)
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-            Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name.Contains(tipo))
-            If f Is Nothing Then Return
-            tm.Stop()
-            azione?.Invoke(f)
-            f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pulsante).PerformClick()
-        End Sub
-        tm.Start()
-        apri()
-        tm.Dispose()
-    End Sub
-
     <Fact>
     Public Sub LAnteprimaMostraIlDocumentoDellaVista()
         ConSettings(Sub()

@@ -88,6 +88,21 @@ Public Module UI
         Return testi
     End Function
 
+    ''' <summary>Runs apri; a form it shows whose type name holds tipo gets azione, then a click on its button pulsante.</summary>
+    Public Sub Premi(tipo As String, pulsante As String, apri As Action, Optional azione As Action(Of Form) = Nothing)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+            Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType.Name.Contains(tipo))
+            If f Is Nothing Then Return
+            tm.Stop()
+            azione?.Invoke(f)
+            f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = pulsante).PerformClick()
+        End Sub
+        tm.Start()
+        apri()
+        tm.Dispose()
+    End Sub
+
     ''' <summary>The main window, made as the program's start makes it.</summary>
     Public Function Principale() As FM
         Return Calsano.My.MyProject.Forms.FM
