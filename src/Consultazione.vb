@@ -98,12 +98,14 @@ Public Class Consultazione
         Next
 
         ' Counterpart type first, then the item, so each item's subtotal sits inside its type.
-        ' Without Rows only the group rows and the footer show.
         GridView1.ClearGrouping()
         If IM.Opzioni.Consultazione.RaggruppaTipo Then colPrefixControparte.Group()
         If IM.Opzioni.Consultazione.SubTotali Then colNomePrincipale.Group()
-        GridView1.OptionsView.ShowDataRows = IM.Opzioni.Consultazione.MostraRighe
-        GridView1.ExpandAllGroups()
+        If IM.Opzioni.Consultazione.MostraRighe Then
+            GridView1.ExpandAllGroups()
+        Else
+            GridView1.CollapseAllGroups()
+        End If
         GridView1.RefreshData()
     End Sub
 

@@ -408,17 +408,16 @@ Public Class ColumnView
         Dim nip = If(gv IsNot Nothing AndAlso OptionsBehavior.Editable, gv.OptionsView.NewItemRowPosition, NewItemRowPosition.None)
         If Grid.Columns.Count > 0 Then
             If nip = NewItemRowPosition.Top Then AddRow(NewRow)
-            ' A group shows when its parent is open; the data rows show, unless hidden, in the open
-            ' groups of the last level.
-            Dim data = gv Is Nothing OrElse gv.OptionsView.ShowDataRows, vis(GroupCols.Count) As Boolean
+            ' A group shows when its parent is open; the data rows show in the open groups of the last level.
+            Dim vis(GroupCols.Count) As Boolean
             vis(0) = True
-            If GroupCols.Count = 0 AndAlso data Then
+            If GroupCols.Count = 0 Then
                 For Each x In Rows : AddRow(Key(x)) : Next
             End If
             For Each g In Groups
                 If vis(g.Level) Then AddRow(g)
                 vis(g.Level + 1) = vis(g.Level) AndAlso Open.Contains(g.Value)
-                If vis(g.Level + 1) AndAlso data AndAlso g.Level = GroupCols.Count - 1 Then
+                If vis(g.Level + 1) AndAlso g.Level = GroupCols.Count - 1 Then
                     For i = g.First To g.First + g.Count - 1 : AddRow(Key(Rows(i))) : Next
                 End If
             Next

@@ -79,8 +79,6 @@ Public Class GridOptionsView
     Public Property GroupDrawMode As GroupDrawMode
     Public Property NewItemRowPosition As NewItemRowPosition
     Public Property ShowColumnHeaders As Boolean = True
-    ' False shows the group rows and the footer without the data rows.
-    Public Property ShowDataRows As Boolean = True
     Public Property ShowFooter As Boolean
     Public Property ShowGroupPanel As Boolean
     Public Property ShowHorzLines As Boolean
