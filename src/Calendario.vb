@@ -107,7 +107,7 @@ Public Class Calendario
     Public Overrides Sub PostQuery()
         With SchedulerControl1
             .BeginUpdate()
-            .LimitInterval.Start = IM.Periodo.DaData.AddDays(1)
+            .LimitInterval.Start = IM.Periodo.DaData
             .LimitInterval.End = IM.Periodo.AData.AddDays(1)
             ' Resources are bound before appointments so that each IDPrincipale finds its resource
             ' when the appointments are built.

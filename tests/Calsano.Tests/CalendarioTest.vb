@@ -69,6 +69,12 @@ Public Class CalendarioTest
                    v.cmdDescrizioneLunga.PerformClick()
                    Dim p = v.SchedulerStorage1.Appointments.Items.First(Function(a) CType(a.GetRow(v.SchedulerStorage1), DataRowView).Row("LabelID") = "2")
                    Assert.Equal(R.s_CENTER & ":" & vbCrLf & "Cantiere" & vbCrLf & Preferenze.TipoOre2 & ": 2" & vbCrLf & "turno", p.Subject)
+
+                   ' A new period takes a view that shows none of its days to its first day.
+                   v.SchedulerControl1.ActiveViewType = SchedulerViewType.Day
+                   v.IM.Periodo = New ClassePeriodo(#4/1/2024#, #4/30/2024#)
+                   v.Requery()
+                   Assert.Equal(#4/1/2024#, v.SchedulerControl1.Start)
                    v.Close()
                End Sub)
     End Sub
