@@ -197,10 +197,10 @@ Module Com
 
                     Case Else 'some other error
 
-                        ' Any other database error drops this row's local changes, and the batch
-                        ' goes on with the next row.
-                        e.Row.RejectChanges()
-                        e.Status = UpdateStatus.Continue
+                        ' Any other database error keeps this row's local changes, leaves the
+                        ' message on the row and stops the rest of the batch.
+                        e.Row.RowError = dbex.Errors(0).Message
+                        e.Status = UpdateStatus.SkipAllRemainingRows
                 End Select
             End If
             'an error occured because of concurrency
