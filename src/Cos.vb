@@ -28,10 +28,10 @@ Module Cos
 
     ''' <summary>
     ''' Three sections: positive, negative, zero. The zero section "#" prints nothing, so a total of
-    ''' 0 shows blank. Negatives keep at most two decimals, so 5.5 shows "5.50" but -5.5 shows
-    ''' "-5.5".
+    ''' 0 shows blank. Negatives keep two decimals like positives, so 5.5 shows "5.50" and -5.5 shows
+    ''' "-5.50".
     ''' </summary>
-    Public Const FormatoTotali = "{0:#,##0.00;-#,##0.##;#}"
+    Public Const FormatoTotali = "{0:#,##0.00;-#,##0.00;#}"
 
     ''' <summary>
     ''' Elenco delle costanti utilizzate nei vari moduli, per differenziare la data.
