@@ -36,6 +36,8 @@ Module Draw
         Else
             e.Graphics.FillRectangle(brNormal, rBack)
         End If
+        brNormal.Dispose()
+        br2.Dispose()
 
         e.Appearance.DrawString(e.Cache, e.Column.Caption, e.Info.CaptionRect)
         e.Info.InnerElements.DrawObjects(e.Info, e.Info.Cache, Point.Empty)
