@@ -290,6 +290,7 @@ Partial Public Class FM
         End Select
         Dim f As New frmVoci(m, "", True, "")
         f.ShowDialog()
+        f.Dispose()
     End Sub
     Private Sub cmdCategorie_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdCategorieDipendenti.ItemClick, cmdCategorieCenter.ItemClick, cmdCategorieAssenze.ItemClick, cmdCategorieSpese.ItemClick, cmdCategorieForniture.ItemClick
         Dim m As Enumeratori.enModo
@@ -303,6 +304,7 @@ Partial Public Class FM
         End Select
         Dim f As New frmCategorie(m)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     ''' <summary>

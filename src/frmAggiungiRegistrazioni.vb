@@ -501,6 +501,7 @@ Public Class frmAggiungiRegistrazioni
                 ' selectable.
                 ImpostaDxVoci(Modo, dx, DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor)
             End If
+            f.Dispose()
         End If
     End Sub
 End Class

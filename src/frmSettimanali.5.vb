@@ -62,6 +62,7 @@ Partial Public Class frmSettimanali
             If F2.ShowDialog() = DialogResult.OK Then
                 ImpostaDxVoci(Modo, LK, TextEditStyles.DisableTextEditor)
             End If
+            F2.Dispose()
             AggiornaStatoComandi()
         End If
     End Sub
@@ -97,6 +98,7 @@ Partial Public Class frmSettimanali
         If F.ShowDialog = DialogResult.OK Then
             Query()
         End If
+        F.Dispose()
         AggiornaStatoComandi()
 
     End Sub
