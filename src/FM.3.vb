@@ -54,6 +54,8 @@ Partial Public Class FM
                     printControl1.ExecCommand(DevExpress.XtraPrinting.PrintingSystemCommand.ExportRtf)
 
             End Select
+            printControl1.Dispose()
+            ps.Dispose()
         End If
     End Sub
 
@@ -97,6 +99,8 @@ Partial Public Class FM
                     printControl1.ExecCommand(DevExpress.XtraPrinting.PrintingSystemCommand.SendRtf)
 
             End Select
+            printControl1.Dispose()
+            ps.Dispose()
         End If
     End Sub
 
