@@ -447,6 +447,7 @@ Public Module Fz
     Public Function zn(ByVal valore As Object) As Object
         ' Zero also becomes DBNull, so a real 0 can never be stored through this.
         If IsNothing(valore) OrElse valore Is DBNull.Value Then Return DBNull.Value
+        If TypeOf valore Is String AndAlso CStr(valore) = "" Then Return DBNull.Value
         If valore = 0 Then Return DBNull.Value
 
         Return valore
