@@ -13,7 +13,7 @@ Module GF
     Public Function Nuovo() As Boolean
         Dim NomeFile As String = ""
         Dim d As New SaveFileDialog
-        d.InitialDirectory = My.Settings.UltimoFileUsato
+        d.InitialDirectory = FolderFromFileName(My.Settings.UltimoFileUsato)
         d.Filter = "Calsano (*.ti9)|*.ti9"
         If d.ShowDialog = DialogResult.OK Then
             ' The demo name is compared case-insensitively and by file name only, so it is refused
@@ -42,7 +42,7 @@ Module GF
 
         If NomeFile = "" Then
             Dim d As New OpenFileDialog
-            d.InitialDirectory = My.Settings.UltimoFileUsato
+            d.InitialDirectory = FolderFromFileName(My.Settings.UltimoFileUsato)
             d.Filter = "Calsano (*.ti9)|*.ti9"
             If d.ShowDialog = DialogResult.OK Then
                 NomeFile = d.FileName
@@ -332,11 +332,11 @@ Module GF
     End Function
 
     ''' <summary>
-    ''' The result keeps the trailing backslash, e.g. "C:\a\b.ti9" gives "C:\a\". With no backslash,
-    ''' -1 + 1 = 0 gives an empty string.
+    ''' The result keeps the trailing backslash or slash, e.g. "C:\a\b.ti9" gives "C:\a\" and
+    ''' "/a/b.ti9" gives "/a/". With neither, -1 + 1 = 0 gives an empty string.
     ''' </summary>
     Public Function FolderFromFileName(ByVal FileFullPath As String) As String
-        Dim pos As Integer = FileFullPath.LastIndexOfAny("\")
+        Dim pos As Integer = FileFullPath.LastIndexOfAny("\/")
         pos += 1
         Return FileFullPath.Substring(0, pos)
     End Function
