@@ -92,7 +92,7 @@ Public Class GestionePeriodo
         Me.riRange.Buttons.Clear()
         Me.riRange.Buttons.AddRange(Bottoni1)
         ' The period name cannot be typed here; only ElaboraPeriodo writes it.
-        Me.riRange.TextEditStyle = TextEditStyles.HideTextEditor
+        Me.riRange.TextEditStyle = TextEditStyles.DisableTextEditor
 
         'riDaA
         Me.riDaA.Buttons.Clear()
@@ -296,10 +296,10 @@ Public Class GestionePeriodo
         PopupPeriodo.ShowPopup(DirectCast(sender, System.Windows.Forms.Control).PointToScreen(New Point(0, DirectCast(sender, System.Windows.Forms.Control).Height)))
     End Sub
     Private Sub ElaboraPeriodo()
-        ' While an editor is open, the new name must go into that editor, because writing the
+        ' While the range editor is open, the new name must go into that editor, because writing the
         ' item's EditValue would not show in it. DirectCast throws if the open editor is not a
         ' ButtonEdit.
-        If FM.RibbonControl1.Manager.ActiveEditor Is Nothing Then
+        If FM.RibbonControl1.Manager.ActiveEditor Is Nothing OrElse FM.RibbonControl1.Manager.ActiveEditItemLink Is Nothing OrElse FM.RibbonControl1.Manager.ActiveEditItemLink.Item IsNot BarEditRange Then
             BarEditRange.EditValue = mPeriodo.NomePeriodo
         Else
             DirectCast(FM.RibbonControl1.Manager.ActiveEditor, DevExpress.XtraEditors.ButtonEdit).EditValue = mPeriodo.NomePeriodo
@@ -323,9 +323,10 @@ Public Class GestionePeriodo
     Private Sub ChiediDate()
 
         ' The dialog opens on the current dates; Cancel leaves the period unchanged.
-        Dim objFrmDaA As New frmDaA(mPeriodo.DaData, mPeriodo.AData)
-        If objFrmDaA.ShowDialog = Windows.Forms.DialogResult.OK Then
-            mPeriodo.SetDate(CDate(objFrmDaA.dxDaData.EditValue), CDate(objFrmDaA.dxAData.EditValue))
-        End If
+        Using objFrmDaA As New frmDaA(mPeriodo.DaData, mPeriodo.AData)
+            If objFrmDaA.ShowDialog = Windows.Forms.DialogResult.OK Then
+                mPeriodo.SetDate(CDate(objFrmDaA.dxDaData.EditValue), CDate(objFrmDaA.dxAData.EditValue))
+            End If
+        End Using
     End Sub
 End Class

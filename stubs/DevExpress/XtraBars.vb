@@ -271,7 +271,7 @@ Public Class BarItem
 End Class
 
 Public Class BarItemLink
-    Friend Item As BarItem
+    Public Item As BarItem
     Public Sub New()
     End Sub
     Public Property BeginGroup As Boolean
@@ -321,6 +321,7 @@ Public Class BarManager
     End Sub
     ' Nothing: the stand-in's bar editors are always live controls, so EditValue is set on the item.
     Public ReadOnly Property ActiveEditor As BaseEdit
+    Public ReadOnly Property ActiveEditItemLink As BarItemLink
     Public Property AllowShowToolbarsPopup As Boolean
     Public ReadOnly Property Bars As Bars = New Bars()
     Public ReadOnly Property DockControls As BarDockControls = New BarDockControls()
