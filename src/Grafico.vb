@@ -456,12 +456,9 @@ Public Class Grafico
             End If
 
             If IM.Opzioni.Grafico.Argomento = "By Week" Then
-                ' The week number uses the first day of the week from Fz and rule 3, the first
-                ' full week of the year. Year(Data) is grouped too, so equal week numbers from
-                ' different years stay apart.
-                sSQL.Append(" DatePart('ww',Data," & CStr(CInt(Fz.PrimoGiornoDellaSettimana())) & ",3)")
-                sSQL.Append(",")
-                sSQL.Append(" Year(Data)")
+                ' Rows are grouped by the first day of their week, using the first day of the
+                ' week from Fz, so a week that spans the year end stays a single group.
+                sSQL.Append(" DateAdd('d',1-Weekday(Data," & CStr(CInt(Fz.PrimoGiornoDellaSettimana())) & "),Data)")
             End If
 
             If IM.Opzioni.Grafico.Argomento = "By Month" Then
@@ -889,15 +886,6 @@ Public Class Grafico
 
                 For Each row In res.Rows
                     row("Argomento") = Fz.DataAAAAMMGG(Fz.FineSettimana(CDate(row("Argomento"))))
-                Next
-                ' A week across New Year comes as two groups (Year(Data) differs) with the same
-                ' argument, so their sums are added into the first one's point.
-                For i As Integer = res.Rows.Count - 1 To 1 Step -1
-                    row = res.Select("Argomento='" & res.Rows(i)("Argomento") & "'")(0)
-                    If row IsNot res.Rows(i) Then
-                        row("Valore") += res.Rows(i)("Valore")
-                        res.Rows.RemoveAt(i)
-                    End If
                 Next
 
             Case ("By Month")
@@ -1347,7 +1335,7 @@ Public Class Grafico
             p = hitInfo.SeriesPoint
         End If
 
-        If Not (hitInfo.InSeries AndAlso p IsNot Nothing) Then
+        If Not (hitInfo.InSeries AndAlso p IsNot Nothing AndAlso p.Tag IsNot Nothing) Then
             If c Is ChartControl1 Then
                 lblChart1.Text = ""
             Else

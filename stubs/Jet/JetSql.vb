@@ -12,9 +12,10 @@ Namespace Global.System.Data.OleDb
     ''' <summary>
     ''' Translates one Jet statement. Only the Jet forms the program sends are handled:
     ''' ? parameters (bound by position, as @p1, @p2, ...), #m/d/yyyy# dates, SELECT TOP n,
-    ''' @@IDENTITY, First(), Year(), Month(), DatePart('ww', d, firstday, 3), the &amp; operator, and
-    ''' a saved query of the file named where a table stands: it becomes its SELECT as a subquery,
-    ''' and the names of its PARAMETERS clause take the next positions, in their declared order.
+    ''' @@IDENTITY, First(), Year(), Month(), DateAdd('d', n, d), Weekday(d, firstday), the &amp;
+    ''' operator, and a saved query of the file named where a table stands: it becomes its SELECT as
+    ''' a subquery, and the names of its PARAMETERS clause take the next positions, in their
+    ''' declared order.
     ''' </summary>
     Friend NotInheritable Class JetSql
 
@@ -257,32 +258,28 @@ Namespace Global.System.Data.OleDb
                             Return "CAST(strftime('%Y'," & args(0) & ") AS INTEGER)"
                         Case "MONTH"
                             Return "CAST(strftime('%m'," & args(0) & ") AS INTEGER)"
-                        Case "DATEPART"
-                            Return DatePart(args)
+                        Case "DATEADD"
+                            Return DateAdd(args)
+                        Case "WEEKDAY"
+                            Return Weekday(args)
                     End Select
                     Return t.Text & "(" & String.Join(",", args) & ")"
             End Select
             Return t.Text
         End Function
 
-        ''' <summary>
-        ''' DatePart('ww', d, firstday, 3): the week of the year, where week 1 is the first full
-        ''' week (vbFirstFullWeek) and weeks start on firstday (1 Sunday ... 7 Saturday). Days
-        ''' before week 1 belong to the last week of the year before.
-        ''' </summary>
-        Private Shared Function DatePart(args As List(Of String)) As String
-            Dim firstDay As Integer = If(args.Count > 2, Integer.Parse(args(2), CultureInfo.InvariantCulture), 1)
-            Dim firstWeek As Integer = If(args.Count > 3, Integer.Parse(args(3), CultureInfo.InvariantCulture), 1)
-            If args(0).Trim("'"c, """"c).ToLowerInvariant() <> "ww" OrElse firstWeek <> 3 OrElse firstDay < 1 OrElse firstDay > 7 Then
-                Throw New OleDbException("The stand-in supports only DatePart('ww', date, 1..7, 3).", "3000")
+        ''' <summary>DateAdd('d', n, d): d moved by n days, its time of day kept.</summary>
+        Private Shared Function DateAdd(args As List(Of String)) As String
+            If args(0).Trim("'"c, """"c).ToLowerInvariant() <> "d" Then
+                Throw New OleDbException("The stand-in supports only DateAdd('d', number, date).", "3000")
             End If
-            Dim d As String = args(1)
-            Dim k As String = CStr(firstDay - 1)
-            ' The start of the week of d, and the start of week 1 of that start's year.
-            Dim ws As String = "date(" & d & ",'-'||((CAST(strftime('%w'," & d & ") AS INTEGER)+7-" & k & ")%7)||' days')"
-            Dim y0 As String = "(strftime('%Y'," & ws & ")||'-01-01')"
-            Dim w1 As String = "date(" & y0 & ",'+'||((" & k & "-CAST(strftime('%w'," & y0 & ") AS INTEGER)+7)%7)||' days')"
-            Return "(CAST(julianday(" & ws & ")-julianday(" & w1 & ") AS INTEGER)/7+1)"
+            Return "strftime('%Y-%m-%d %H:%M:%S'," & args(2) & ",(" & args(1) & ")||' days')"
+        End Function
+
+        ''' <summary>Weekday(d, firstday): 1 for a day that is firstday (1 Sunday ... 7 Saturday), up to 7.</summary>
+        Private Shared Function Weekday(args As List(Of String)) As String
+            Dim firstDay As Integer = If(args.Count > 1, Integer.Parse(args(1), CultureInfo.InvariantCulture), 1)
+            Return "((CAST(strftime('%w'," & args(0) & ") AS INTEGER)+8-" & firstDay & ")%7+1)"
         End Function
 
         ''' <summary>A saved query's SELECT; its PARAMETERS take the next positions.</summary>
