@@ -598,6 +598,7 @@ Public Class Calendario
         frm.dxData.EditValue = SchedulerControl1.SelectedInterval.Start
         ImpostaPrincipaleControparte(frm, Tipo, IM.Modo, SchedulerControl1.SelectedResource.Id)
         frm.ShowDialog()
+        frm.Dispose()
         AggiornaStatoComandi()
     End Sub
     Private Sub cmdModificaTutto_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdModificaTutto.ItemClick

@@ -488,6 +488,7 @@ Partial Public Class FM
         End Select
         f = New frmAggiungiRegistrazioni(Modo, True)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
 

@@ -1690,6 +1690,7 @@ Public Class Grafico
         End If
 
         frm.ShowDialog()
+        frm.Dispose()
 
         ' Only the command state is refreshed after the dialog. The charts keep their data until
         ' the next query.

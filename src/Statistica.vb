@@ -438,6 +438,14 @@ Public Class Statistica
         End If
     End Sub
 
+    Private FontGrassetto As Font
+    Private FontNormale As Font
+
+    Private Sub Statistica_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If FontGrassetto IsNot Nothing Then FontGrassetto.Dispose()
+        If FontNormale IsNot Nothing Then FontNormale.Dispose()
+    End Sub
+
     Private Sub MyPivotGridControl1_CustomDrawFieldValue(ByVal sender As Object, ByVal e As DevExpress.XtraPivotGrid.PivotCustomDrawFieldValueEventArgs) Handles PivotGridControl1.CustomDrawFieldValue
         'Uso nomecontroparte, scrivo in grassetto quel campo se è il focusedcell
         If e.Field Is Nothing Then Exit Sub
@@ -452,9 +460,11 @@ Public Class Statistica
         ' The counterpart header is bold when its index range covers the focused cell, e.g. a
         ' header spanning rows 4 to 6 with focus on row 5.
         If e.MinIndex <= fInd AndAlso fInd <= e.MaxIndex Then
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            If FontGrassetto Is Nothing Then FontGrassetto = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.Font = FontGrassetto
         Else
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Regular)
+            If FontNormale Is Nothing Then FontNormale = New Font(e.Appearance.Font, FontStyle.Regular)
+            e.Appearance.Font = FontNormale
         End If
     End Sub
 
@@ -505,6 +515,7 @@ Public Class Statistica
         If IDControparteSelezionata > 0 Then ImpostaPrincipaleControparte(F, Tipo, IM.Modo, IDControparteSelezionata)
 
         F.ShowDialog()
+        F.Dispose()
         AggiornaStatoComandi()
 
     End Sub
