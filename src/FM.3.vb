@@ -464,6 +464,7 @@ Partial Public Class FM
         ' The empty first argument and Nothing open the form without a preselected record.
         f = New frmRegistrazioni("", Modo, Nothing)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub AggiungiRegistrazioni_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdAggiungiPresenze.ItemClick, cmdAggiungiAssenze.ItemClick, cmdAggiungiSpese.ItemClick, cmdAggiungiForniture.ItemClick

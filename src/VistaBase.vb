@@ -535,6 +535,7 @@ Public Class VistaBase
             'Usa le chiavi evidenziate per scegliere quali registrazioni modificare
             Dim FRG As New frmRegistrazioni(IDs, "", Nothing)
             FRG.ShowDialog()
+            FRG.Dispose()
         End If
 
     End Sub
@@ -548,6 +549,7 @@ Public Class VistaBase
             'Usa le chiavi evidenziate per scegliere quali registrazioni modificare
             Dim FRG As New frmRegistrazioni(IDs, "", Nothing)
             FRG.ShowDialog()
+            FRG.Dispose()
         End If
 
     End Sub
