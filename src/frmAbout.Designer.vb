@@ -72,7 +72,7 @@ Partial Class frmAbout
         '
         'lblVersione
         '
-        Me.lblVersione.Appearance.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch, CType(0, Byte))
+        Me.lblVersione.Appearance.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblVersione.Appearance.ForeColor = System.Drawing.Color.White
         Me.lblVersione.Appearance.Options.UseFont = True
         Me.lblVersione.Appearance.Options.UseForeColor = True
