@@ -345,8 +345,13 @@ Public Class frmAggiungiRegistrazioni
         r.Item("Note") = dxNote.EditValue
         dt.Rows.Add(r)
 
-        da.Update(dt)
-        ' Commit or Rollback are reached only when Update returns normally.
+        Try
+            da.Update(dt)
+        Catch
+            tx.Rollback()
+            Throw
+        End Try
+        ' When Update throws, the transaction is rolled back above and the exception goes on to the caller.
         If Not dt.HasErrors Then
             tx.Commit()
             Return True

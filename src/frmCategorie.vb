@@ -344,7 +344,13 @@ Public Class frmCategorie
         daUpdate.DeleteCommand.Transaction = SubTR
         ' Only rows in the requested states are sent, which lets Salva split inserts and deletes
         ' of DTMaster into separate passes.
-        daUpdate.Update(wdt.Select(Nothing, Nothing, State))
+        ' A failed pass is rolled back here, and Salva then rolls back MainTR and tells the user.
+        Try
+            daUpdate.Update(wdt.Select(Nothing, Nothing, State))
+        Catch
+            SubTR.Rollback()
+            Return False
+        End Try
         If (Not wdt.HasErrors) Then
             SubTR.Commit()
             Return True

@@ -263,7 +263,12 @@ fff:
         da.InsertCommand.Transaction = trans
         da.UpdateCommand.Transaction = trans
         da.DeleteCommand.Transaction = trans
-        da.Update(DT)
+        Try
+            da.Update(DT)
+        Catch
+            trans.Rollback()
+            Throw
+        End Try
         ' Rows are committed together or all rolled back.
         If Not DT.HasErrors Then
             trans.Commit()

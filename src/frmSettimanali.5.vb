@@ -211,7 +211,12 @@ Partial Public Class frmSettimanali
         da.UpdateCommand.Transaction = trans
         da.DeleteCommand.Transaction = trans
 
-        da.Update(DT)
+        Try
+            da.Update(DT)
+        Catch
+            trans.Rollback()
+            Throw
+        End Try
 
         ' Row errors are the failure signal here. Any flagged row rolls back the whole week, not
         ' just that row.

@@ -386,7 +386,12 @@ Public Class frmVoci
 
         ' Row states are not accepted during Update. After a rollback, DT still holds every
         ' pending change, so the user can correct the data and save again.
-        daSpedizioniere.Update(DT)
+        Try
+            daSpedizioniere.Update(DT)
+        Catch
+            TransactionSpedizioniere.Rollback()
+            Throw
+        End Try
 
         If Not DT.HasErrors Then
             TransactionSpedizioniere.Commit()
