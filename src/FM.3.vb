@@ -427,6 +427,7 @@ Partial Public Class FM
     Private Sub cmdImpostaPagina_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdImpostaPagina.ItemClick
         Dim f As New frmImpostaPagina(Fz.TipoMDICorrente)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub cmdOpzioniProgramma_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdOpzioniProgramma.ItemClick

@@ -55,8 +55,8 @@ Public Class frmOpzioni
     End Sub
     Private Function GetSkinImage(ByVal button As SimpleButton, ByVal width As Integer, ByVal height As Integer, ByVal indent As Integer) As System.Drawing.Bitmap
         Dim img As Bitmap = New Bitmap(width, height)
-        Using gr = Graphics.FromImage(img)
-            Dim til As New StyleObjectInfoArgs(New GraphicsCache(gr))
+        Using gr = Graphics.FromImage(img), cache As New GraphicsCache(gr)
+            Dim til As New StyleObjectInfoArgs(cache)
             til.Bounds = New Rectangle(0, 0, width, height)
             button.LookAndFeel.Painter.GroupPanel.DrawObject(til)
             button.LookAndFeel.Painter.Border.DrawObject(til)
@@ -138,8 +138,9 @@ Public Class frmOpzioni
                 Exit Sub
         End Select
 
-        Dim f As New frmImpostaPagina(TipoDoc)
-        f.ShowDialog()
+        Using f As New frmImpostaPagina(TipoDoc)
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub cmdAiuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAiuto.Click

@@ -4,11 +4,15 @@ Imports System.Drawing.Drawing2D
 Namespace DevExpress.Utils.Drawing
 
 Public Class GraphicsCache
+    Implements IDisposable
     Friend ReadOnly Graphics As Graphics
     Public Sub New(g As Graphics)
         Graphics = g
     End Sub
     Public Sub New()
+    End Sub
+    ' Nothing is cached here, and the Graphics stays its caller's.
+    Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 End Class
 
