@@ -81,7 +81,12 @@ Public Class frmPreferenze
         DA.InsertCommand.Transaction = T
         DA.UpdateCommand.Transaction = T
         DA.DeleteCommand.Transaction = T
-        DA.Update(Me.DT)
+        Try
+            DA.Update(Me.DT)
+        Catch
+            T.Rollback()
+            Throw
+        End Try
         If Not Me.DT.HasErrors Then
             T.Commit()
             Me.DT.AcceptChanges()
