@@ -20,37 +20,37 @@ Partial Public Class frmSettimanali
             ' several entries.
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG0) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG0) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G1" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG1) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG1) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G2" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG2) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG2) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G3" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG3) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG3) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G4" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG4) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG4) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G5" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG5) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG5) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         ElseIf TestoColonna = "G6" Then
             If BGridView1.GetRowCellValue(e.RowHandle, colNoteG6) IsNot DBNull.Value AndAlso BGridView1.GetRowCellValue(e.RowHandle, colNoteG6) = "***" Then
                 e.Appearance.ForeColor = ColoreTestoNotaGiorno
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.Font = FontGrassetto(e.Appearance.Font)
             End If
         End If
 
@@ -273,8 +273,9 @@ Partial Public Class frmSettimanali
             SB.Append(R("ID").ToString)
         Next
 
-        Dim F As New frmRegistrazioni(SB.ToString, Tipo, Nothing)
-        F.ShowDialog()
+        Using F As New frmRegistrazioni(SB.ToString, Tipo, Nothing)
+            F.ShowDialog()
+        End Using
         ' This reload runs whatever the dialog returned.
         Query()
     End Sub
@@ -288,6 +289,18 @@ Partial Public Class frmSettimanali
         S = Mid(S, 1, S.Length - 2)
         Return S
     End Function
+    Private FontBold As Font
+    Private Function FontGrassetto(ByVal Base As Font) As Font
+        If FontBold Is Nothing OrElse FontBold.Name <> Base.Name OrElse FontBold.Size <> Base.Size OrElse FontBold.Unit <> Base.Unit Then
+            If FontBold IsNot Nothing Then FontBold.Dispose()
+            FontBold = New Font(Base, FontStyle.Bold)
+        End If
+        Return FontBold
+    End Function
+    Private Sub LiberaFontGrassetto(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If FontBold IsNot Nothing Then FontBold.Dispose()
+        FontBold = Nothing
+    End Sub
     Private Function NomeIDPrincipale() As String
         Dim S As String = ""
         Select Case Modo
