@@ -340,61 +340,61 @@ Public Class frmVoci
         Dim Salvato As Boolean = False
         ' The command builder derives the insert, update and delete commands from this select.
         ' Each mode must name a table whose columns match DT.
-        Dim daSpedizioniere As New OleDb.OleDbDataAdapter("", Com.CN)
-        Dim TransactionSpedizioniere As OleDb.OleDbTransaction
+        Dim daVoci As New OleDb.OleDbDataAdapter("", Com.CN)
+        Dim TransactionVoci As OleDb.OleDbTransaction
 
         Select Case Modo
             Case Enumeratori.enModo.Dipendenti
-                daSpedizioniere.SelectCommand.CommandText = "select * from Dipendenti"
+                daVoci.SelectCommand.CommandText = "select * from Dipendenti"
             Case Enumeratori.enModo.Center
-                daSpedizioniere.SelectCommand.CommandText = "select * from Center"
+                daVoci.SelectCommand.CommandText = "select * from Center"
             Case Enumeratori.enModo.Assenze
-                daSpedizioniere.SelectCommand.CommandText = "select * from Assenze"
+                daVoci.SelectCommand.CommandText = "select * from Assenze"
             Case Enumeratori.enModo.Spese
-                daSpedizioniere.SelectCommand.CommandText = "select * from Spese"
+                daVoci.SelectCommand.CommandText = "select * from Spese"
             Case Enumeratori.enModo.Forniture
-                daSpedizioniere.SelectCommand.CommandText = "select * from Forniture"
+                daVoci.SelectCommand.CommandText = "select * from Forniture"
         End Select
 
-        AddHandler daSpedizioniere.RowUpdated, AddressOf Com.da_RowUpdated
+        AddHandler daVoci.RowUpdated, AddressOf Com.da_RowUpdated
 
-        Dim CBSpedizioniere As New OleDb.OleDbCommandBuilder(daSpedizioniere)
-        CBSpedizioniere.QuotePrefix = "["
-        CBSpedizioniere.QuoteSuffix = "]"
+        Dim CBVoci As New OleDb.OleDbCommandBuilder(daVoci)
+        CBVoci.QuotePrefix = "["
+        CBVoci.QuoteSuffix = "]"
         ' Update and delete locate rows by key alone, so changes made meanwhile by others are
         ' overwritten. With SetAllValues False, only the changed columns are written.
-        CBSpedizioniere.ConflictOption = ConflictOption.OverwriteChanges
-        CBSpedizioniere.SetAllValues = False
+        CBVoci.ConflictOption = ConflictOption.OverwriteChanges
+        CBVoci.SetAllValues = False
 
         'Accetta le modifiche del dataset dopo quelle fatte nel database.
-        daSpedizioniere.AcceptChangesDuringUpdate = False
+        daVoci.AcceptChangesDuringUpdate = False
 
         'Si ferma alla prima riga che s'incontra con un errore
-        daSpedizioniere.ContinueUpdateOnError = False
+        daVoci.ContinueUpdateOnError = False
 
-        daSpedizioniere.InsertCommand = CBSpedizioniere.GetInsertCommand
-        daSpedizioniere.UpdateCommand = CBSpedizioniere.GetUpdateCommand
-        daSpedizioniere.DeleteCommand = CBSpedizioniere.GetDeleteCommand
+        daVoci.InsertCommand = CBVoci.GetInsertCommand
+        daVoci.UpdateCommand = CBVoci.GetUpdateCommand
+        daVoci.DeleteCommand = CBVoci.GetDeleteCommand
 
         ' Each command must carry the transaction explicitly, because the connection has a pending
         ' transaction.
-        TransactionSpedizioniere = Com.CN.BeginTransaction
+        TransactionVoci = Com.CN.BeginTransaction
 
-        daSpedizioniere.InsertCommand.Transaction = TransactionSpedizioniere
-        daSpedizioniere.UpdateCommand.Transaction = TransactionSpedizioniere
-        daSpedizioniere.DeleteCommand.Transaction = TransactionSpedizioniere
+        daVoci.InsertCommand.Transaction = TransactionVoci
+        daVoci.UpdateCommand.Transaction = TransactionVoci
+        daVoci.DeleteCommand.Transaction = TransactionVoci
 
         ' Row states are not accepted during Update. After a rollback, DT still holds every
         ' pending change, so the user can correct the data and save again.
         Try
-            daSpedizioniere.Update(DT)
+            daVoci.Update(DT)
         Catch
-            TransactionSpedizioniere.Rollback()
+            TransactionVoci.Rollback()
             Throw
         End Try
 
         If Not DT.HasErrors Then
-            TransactionSpedizioniere.Commit()
+            TransactionVoci.Commit()
 
             Com.dtVoci(Modo).BeginLoadData()
             ' Merging with preserveChanges False makes the shared table take DT's values.
@@ -406,7 +406,7 @@ Public Class frmVoci
             DT.AcceptChanges()
             Salvato = True
         Else
-            TransactionSpedizioniere.Rollback()
+            TransactionVoci.Rollback()
 
             Dim drv As DataRowView
             ' Each failed row is selected and its error is shown in turn.
