@@ -237,7 +237,7 @@ Public Class Calendario
     End Function
     Private Function CreaParamADataPerCalendario() As OleDbParameter
         Dim par As New OleDbParameter
-        par.ParameterName = "DammiDaData"
+        par.ParameterName = "DammiAData"
         par.DbType = DbType.Date
         par.Value = IM.Periodo.AData.AddDays(7)
         Return par

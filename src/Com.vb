@@ -63,8 +63,8 @@ Module Com
     ''' <summary>
     ''' Argomento is a topic ID in Calsano.chm in the program folder.
     ''' </summary>
-    Public Sub Aiuto(ByVal Mee As Form, ByVal Argomento As String)
-        Help.ShowHelp(Mee, PercorsoProgramma() & "Calsano.chm", HelpNavigator.TopicId, Argomento)
+    Public Sub Aiuto(ByVal Proprietario As Form, ByVal Argomento As String)
+        Help.ShowHelp(Proprietario, PercorsoProgramma() & "Calsano.chm", HelpNavigator.TopicId, Argomento)
     End Sub
 
     ''' <summary>Opens a web page in the browser: Mono on Unix opens no URL by itself, xdg-open does.</summary>

@@ -109,7 +109,7 @@ Partial Public Class FM
 #Region "VisualizzaMenuBar_ItemClick"
 
     ' schermo pieno
-    Private Sub cmdSchemoPieno_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdSchermoPieno.ItemClick
+    Private Sub cmdSchermoPieno_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdSchermoPieno.ItemClick
         ' Toggle: from full screen everything is restored. From any other state, including a
         ' partial collapse, everything is collapsed.
         If SchermoPieno() Then
@@ -576,7 +576,7 @@ Partial Public Class FM
     ''' <summary>
     ''' Each link switches the current tab to another view type in place.
     ''' </summary>
-    Private Sub NavBarControl2_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarControlCUR.LinkClicked
+    Private Sub NavBarControlCUR_LinkClicked(ByVal sender As Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarControlCUR.LinkClicked
         Select Case e.Link.ItemName
             Case NavBarItemCAL.Name
                 CambiaVista(Enumeratori.enDOC.Calendario)
@@ -616,27 +616,27 @@ Partial Public Class FM
 
     Private Sub cmdSettimanali_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdPresenzeSettimanali.ItemClick, cmdAssenzeSettimanali.ItemClick, cmdSpeseSettimanali.ItemClick, cmdFornitureSettimanali.ItemClick
         Dim Modo As Enumeratori.enModo
-        Dim Fonte As String
+        Dim Tipo As String
         ' Supplies use Center mode, while attendance, absences and expenses use Dipendenti. Case
-        ' Else exits, so the form is never opened with Fonte unset.
+        ' Else exits, so the form is never opened with Tipo unset.
         Select Case e.Item.Name
             Case cmdPresenzeSettimanali.Name
-                Fonte = "P"
+                Tipo = "P"
                 Modo = Enumeratori.enModo.Dipendenti
             Case cmdAssenzeSettimanali.Name
-                Fonte = "A"
+                Tipo = "A"
                 Modo = Enumeratori.enModo.Dipendenti
             Case cmdSpeseSettimanali.Name
-                Fonte = "S"
+                Tipo = "S"
                 Modo = Enumeratori.enModo.Dipendenti
             Case cmdFornitureSettimanali.Name
-                Fonte = "F"
+                Tipo = "F"
                 Modo = Enumeratori.enModo.Center
             Case Else
                 Exit Sub
         End Select
 
-        Dim f As New frmSettimanali(Fonte, Modo)
+        Dim f As New frmSettimanali(Tipo, Modo)
         f.ShowDialog()
 
     End Sub

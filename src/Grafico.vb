@@ -1371,17 +1371,11 @@ Public Class Grafico
             Case ("By Week")
 
                 Dim dt As Date
-                Dim dt1 As DateTime
-                Dim dt2 As DateTime
-                Dim Giorno As Integer
-                Dim Anno As Integer
+                Dim Settimana As Integer
 
                 dt = Fz.DataFromAAAAMMGG(d("Argomento"))
-                Giorno = Fz.NumeroSettimana(dt)
-                Anno = Year(dt)
-                dt1 = Fz.InizioSettimana(dt)
-                dt2 = Fz.FineSettimana(dt)
-                a = "Week " & Giorno & " (" & Fz.NomeSettimana(Fz.InizioSettimana(dt)) & ")"
+                Settimana = Fz.NumeroSettimana(dt)
+                a = "Week " & Settimana & " (" & Fz.NomeSettimana(Fz.InizioSettimana(dt)) & ")"
 
             Case ("By Month")
 
@@ -1395,34 +1389,34 @@ Public Class Grafico
 
         Dim s As DevExpress.XtraCharts.Series = CType(p.Series, DevExpress.XtraCharts.Series)
 
-        Dim tipo As String = ""
-        Dim tipot As String = ""
+        Dim Simbolo As String = ""
+        Dim NomeSerie As String = ""
 
         Select Case s.Name
             Case ("Presenze")
-                tipot = My.Resources.s_PRESENZE
-                tipo = Com.Preferenze.SimboloOre
+                NomeSerie = My.Resources.s_PRESENZE
+                Simbolo = Com.Preferenze.SimboloOre
             Case ("Ore1")
-                tipot = Com.Preferenze.TipoOre1
-                tipo = Com.Preferenze.SimboloOre
+                NomeSerie = Com.Preferenze.TipoOre1
+                Simbolo = Com.Preferenze.SimboloOre
             Case ("Ore2")
-                tipot = Com.Preferenze.TipoOre2
-                tipo = Com.Preferenze.SimboloOre
+                NomeSerie = Com.Preferenze.TipoOre2
+                Simbolo = Com.Preferenze.SimboloOre
             Case ("Ore3")
-                tipot = Com.Preferenze.TipoOre3
-                tipo = Com.Preferenze.SimboloOre
+                NomeSerie = Com.Preferenze.TipoOre3
+                Simbolo = Com.Preferenze.SimboloOre
             Case ("Assenze")
-                tipot = My.Resources.s_ASSENZE
-                tipo = Com.Preferenze.SimboloOre
+                NomeSerie = My.Resources.s_ASSENZE
+                Simbolo = Com.Preferenze.SimboloOre
             Case ("Spese")
-                tipot = My.Resources.s_SPESE
-                tipo = Com.Preferenze.SimboloValuta
+                NomeSerie = My.Resources.s_SPESE
+                Simbolo = Com.Preferenze.SimboloValuta
             Case ("Forniture")
-                tipot = My.Resources.s_FORNITURE
-                tipo = Com.Preferenze.SimboloValuta
+                NomeSerie = My.Resources.s_FORNITURE
+                Simbolo = Com.Preferenze.SimboloValuta
         End Select
 
-        Dim st As String = a & "   -   " & tipot & ":  " & d("Valore").ToString & " " & tipo
+        Dim st As String = a & "   -   " & NomeSerie & ":  " & d("Valore").ToString & " " & Simbolo
 
         ' Date groupings put the view title in front, since the argument alone does not name the
         ' item.

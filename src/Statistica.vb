@@ -342,7 +342,7 @@ Public Class Statistica
 
 #Region "Gestione comandi"
 
-    Private Sub cmdNessunInterallo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdNessunIntervallo.ItemClick
+    Private Sub cmdNessunIntervallo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdNessunIntervallo.ItemClick
         IM.Opzioni.Statistica.GroupInterval = PivotGroupInterval.Alphabetical
         PostImposta()
     End Sub
@@ -446,7 +446,7 @@ Public Class Statistica
         If FontNormale IsNot Nothing Then FontNormale.Dispose()
     End Sub
 
-    Private Sub MyPivotGridControl1_CustomDrawFieldValue(ByVal sender As Object, ByVal e As DevExpress.XtraPivotGrid.PivotCustomDrawFieldValueEventArgs) Handles PivotGridControl1.CustomDrawFieldValue
+    Private Sub PivotGridControl1_CustomDrawFieldValue(ByVal sender As Object, ByVal e As DevExpress.XtraPivotGrid.PivotCustomDrawFieldValueEventArgs) Handles PivotGridControl1.CustomDrawFieldValue
         'Uso nomecontroparte, scrivo in grassetto quel campo se è il focusedcell
         If e.Field Is Nothing Then Exit Sub
         If Not e.Field.FieldName = "NomeControparte" Then Exit Sub
@@ -507,12 +507,12 @@ Public Class Statistica
 
         'Creo e visualizzo la form frmAggiungiRegistrazione
         Dim F As New frmAggiungiRegistrazioni(Tipo, True)
-        Dim Controparte As String
+        Dim Principale As String
 
-        'Recupero la controparte che è stata presa con un sol click, NORMALE o NON NORMALE
-        Controparte = CStr(PivotGridControl1.GetFieldValue(FieldNomePrincipale, PivotGridControl1.Cells.GetFocusedCellInfo.RowIndex))
-        Dim IDControparteSelezionata As Integer = Fz.RecuperaIDDaNome(Controparte, IM.Modo)
-        If IDControparteSelezionata > 0 Then ImpostaPrincipaleControparte(F, Tipo, IM.Modo, IDControparteSelezionata)
+        'Recupero la voce principale che è stata presa con un sol click, NORMALE o NON NORMALE
+        Principale = CStr(PivotGridControl1.GetFieldValue(FieldNomePrincipale, PivotGridControl1.Cells.GetFocusedCellInfo.RowIndex))
+        Dim IDPrincipaleSelezionato As Integer = Fz.RecuperaIDDaNome(Principale, IM.Modo)
+        If IDPrincipaleSelezionato > 0 Then ImpostaPrincipaleControparte(F, Tipo, IM.Modo, IDPrincipaleSelezionato)
 
         F.ShowDialog()
         F.Dispose()

@@ -94,11 +94,11 @@ Public Class frmRegistrazioni
         End If
         ' The first type with rows is selected, in the order P, A, S, F; with no rows the type
         ' from the constructor stays.
-        If dvPRE.Count > 0 Then ImpostaTipo("P") : GoTo fff
-        If dvASS.Count > 0 Then ImpostaTipo("A") : GoTo fff
-        If dvSPE.Count > 0 Then ImpostaTipo("S") : GoTo fff
+        If dvPRE.Count > 0 Then ImpostaTipo("P") : GoTo TipoScelto
+        If dvASS.Count > 0 Then ImpostaTipo("A") : GoTo TipoScelto
+        If dvSPE.Count > 0 Then ImpostaTipo("S") : GoTo TipoScelto
         If dvFOR.Count > 0 Then ImpostaTipo("F")
-fff:
+TipoScelto:
         NoAction = False
     End Sub
 
@@ -221,17 +221,17 @@ fff:
         ' Returns False and saves nothing when this check holds.
         If LimiteTrialOltrepassato() Then Return False
         '------calcolo lo spacchettamento delle ore---
-        Dim OreP, OreN, OreO, Tot As Double
+        Dim Ore1, Ore2, Ore3, Tot As Double
         For Each dr As DataRow In DT.Rows
             ' Deleted rows are skipped; reading a deleted row's current values throws.
             If dr.RowState <> DataRowState.Added AndAlso dr.RowState <> DataRowState.Modified Then Continue For
             If dr.Item("Tipo") = "P" Then
-                OreP = CDbl(nz(dr.Item("Ore1")))
-                OreN = CDbl(nz(dr.Item("Ore2")))
-                OreO = CDbl(nz(dr.Item("Ore3")))
+                Ore1 = CDbl(nz(dr.Item("Ore1")))
+                Ore2 = CDbl(nz(dr.Item("Ore2")))
+                Ore3 = CDbl(nz(dr.Item("Ore3")))
                 ' For example, Ore1 8, Ore2 0 and Ore3 1.5 store 9.5 in Presenze; a total of 0
                 ' stores DBNull instead of 0.
-                Tot = OreP + OreN + OreO
+                Tot = Ore1 + Ore2 + Ore3
                 If Tot = 0 Then
                     dr.Item("Presenze") = System.DBNull.Value
                 Else

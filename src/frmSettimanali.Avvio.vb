@@ -102,10 +102,10 @@ Partial Public Class frmSettimanali
 
     Private Sub frmSettimanali_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim cn1 As New System.Data.OleDb.OleDbDataAdapter("select * from Registrazioni", cn)
+        Dim da As New System.Data.OleDb.OleDbDataAdapter("select * from Registrazioni", cn)
 
         ' FillSchema loads only the columns and keys of Registrazioni, with no rows.
-        cn1.FillSchema(DT, SchemaType.Source)
+        da.FillSchema(DT, SchemaType.Source)
 
         Select Case Tipo
             Case "P"
@@ -212,14 +212,14 @@ Partial Public Class frmSettimanali
             ' duplicates.
             CMD = "Select Note FROM Registrazioni Where Tipo=? GROUP BY Note"
 
-            Dim cn1 As New System.Data.OleDb.OleDbDataAdapter(CMD, cn)
+            Dim da As New System.Data.OleDb.OleDbDataAdapter(CMD, cn)
             ' OleDb binds "?" markers by position, so the parameter name does not matter but the
             ' order does.
-            cn1.SelectCommand.Parameters.AddWithValue("@Tipo", Tipo)
+            da.SelectCommand.Parameters.AddWithValue("@Tipo", Tipo)
 
             ' Fill appends to dtNote, so each call with CaricaBase True adds the database notes
             ' again.
-            cn1.Fill(dtNote)
+            da.Fill(dtNote)
 
         End If
 

@@ -78,7 +78,7 @@ Partial Public Class frmSettimanali
         End If
     End Sub
     Private Sub BGridView1_CustomRowCellEdit(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs) Handles BGridView1.CustomRowCellEdit
-        Dim PresumibiliNelGiorno As Integer
+        Dim IDControparte As Integer
         Dim DataRighe As DateTime
 
         ' Suffix G0 to G6 is the day offset from IM.Periodo.DaData; e.g. "G3" is the start date
@@ -101,8 +101,8 @@ Partial Public Class frmSettimanali
             Case Else
                 Exit Sub
         End Select
-        PresumibiliNelGiorno = CInt(BGridView1.GetRowCellValue(e.RowHandle, colIDControparte.FieldName))
-        Dim Ris As DataRow() = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & PresumibiliNelGiorno)
+        IDControparte = CInt(BGridView1.GetRowCellValue(e.RowHandle, colIDControparte.FieldName))
+        Dim Ris As DataRow() = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & IDControparte)
         ' A cell with zero or one entry keeps its normal editor. Only days with two or more rows
         ' get the button that opens the detail dialog.
         If Ris.Length < 2 Then
@@ -134,7 +134,7 @@ Partial Public Class frmSettimanali
         Else
 
 
-            Dim PresumibiliNelGiorno As Integer
+            Dim IDControparte As Integer
             Dim DataRighe As DateTime
             Dim Ris As DataRow()
             Dim DR As DataRow
@@ -166,8 +166,8 @@ Partial Public Class frmSettimanali
             If e.IsGetData AndAlso DT.Rows.Count = 0 Then e.Value = DBNull.Value : Exit Sub
 
             ' CInt fails if the row has no counterpart ID, so every grid row must carry one.
-            PresumibiliNelGiorno = CInt(BGridView1.GetRowCellValue(e.RowHandle, colIDControparte.FieldName))
-            Ris = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & PresumibiliNelGiorno)
+            IDControparte = CInt(BGridView1.GetRowCellValue(e.RowHandle, colIDControparte.FieldName))
+            Ris = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & IDControparte)
 
             If e.IsGetData Then
                 Select Case Ris.Length
@@ -215,7 +215,7 @@ Partial Public Class frmSettimanali
                         DRNew = DT.NewRow
                         DRNew("Tipo") = Tipo
                         DRNew(NomeIDPrincipale) = IDPrincipale()
-                        DRNew(NomeIDControparte) = PresumibiliNelGiorno
+                        DRNew(NomeIDControparte) = IDControparte
                         DRNew("Data") = DataRighe
                         DRNew(NomeCampo(e.Column.Name)) = e.Value
                         DT.Rows.Add(DRNew)
@@ -259,9 +259,9 @@ Partial Public Class frmSettimanali
                 Exit Sub
         End Select
 
-        Dim PresumibiliNelGiorno As Integer
-        PresumibiliNelGiorno = CInt(BGridView1.GetRowCellValue(BGridView1.FocusedRowHandle, colIDControparte.FieldName))
-        Dim Ris As DataRow() = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & PresumibiliNelGiorno)
+        Dim IDControparte As Integer
+        IDControparte = CInt(BGridView1.GetRowCellValue(BGridView1.FocusedRowHandle, colIDControparte.FieldName))
+        Dim Ris As DataRow() = DT.Select("Data=" & SQLData(DataRighe) & " AND " & NomeIDControparte() & "=" & IDControparte)
 
         Dim SB As New System.Text.StringBuilder
 
