@@ -192,7 +192,7 @@ Public Class Calendario
         sb.Append(" FROM")
         sb.Append(" RegistrazioniBASE")
         sb.Append(" WHERE")
-        sb.Append(" IDPrincipale IN (" & IM.Fonte.IDs().ToString() & ")")
+        sb.Append(" IDPrincipale IN (" & IM.Fonte.IDs() & ")")
         da = New OleDbDataAdapter(sb.ToString(), CN)
         With da.SelectCommand
             ' OLE DB binds parameters by position, not by name. The order from-date, to-date, mode
@@ -222,7 +222,7 @@ Public Class Calendario
                 sb.Append("Forniture")
         End Select
         sb.Append(" WHERE")
-        sb.Append(" ID IN (" & IM.Fonte.IDs().ToString() & ")")
+        sb.Append(" ID IN (" & IM.Fonte.IDs() & ")")
         da = New OleDbDataAdapter(sb.ToString(), CN)
         da.Fill(dtResources)
     End Sub

@@ -36,7 +36,7 @@ Public Class Consultazione
 
         Dim SQL As New StringBuilder
         SQL.Append("SELECT * FROM RegistrazioniBASE")
-        SQL.Append(" WHERE IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")")
+        SQL.Append(" WHERE IDPrincipale IN (" & IM.Fonte.IDs & ")")
         SQL.Append(" ORDER BY Data")
         Dim DA As New OleDbDataAdapter(SQL.ToString, CN)
         ' Passed by position, in the order RegistrazioniBASE declares them.

@@ -358,10 +358,8 @@ Partial Public Class FM
     End Sub
 
     Private Sub cmdCambiaVista_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdCambiaVistaCAL.ItemClick, cmdCambiaVistaCON.ItemClick, cmdCambiaVistaGRA.ItemClick, cmdCambiaVistaSTA.ItemClick, cmdCambiaVistaTOP.ItemClick
-        Dim oggi As Boolean = True
-        ' oggi is always True, so this picks the first Case whose comparison is True, as in Select
-        ' Case True.
-        Select Case oggi
+        ' This picks the first Case whose comparison is True.
+        Select Case True
             Case e.Item Is cmdCambiaVistaCAL
                 CambiaVista(Enumeratori.enDOC.Calendario)
             Case e.Item Is cmdCambiaVistaCON
@@ -556,8 +554,7 @@ Partial Public Class FM
         IM = currVista.IM.Clone ' aggiunto 2.1.0.1
 
 
-        Dim oggi As Boolean = True
-        Select Case oggi
+        Select Case True
             Case e.Item Is cmdDuplicaInCAL
                 NuovaTabCAL(IM)
             Case e.Item Is cmdDuplicaInCON

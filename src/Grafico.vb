@@ -244,7 +244,7 @@ Public Class Grafico
                     Types &= "'F'"
                 End If
 
-                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")"
+                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs & ")"
                 Dim DaData As OleDb.OleDbParameter = CreaParamDaData()
                 Dim AData As OleDb.OleDbParameter = CreaParamAData()
                 DaData.Value = d1
@@ -289,7 +289,7 @@ Public Class Grafico
                     Types &= "'F'"
                 End If
 
-                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")"
+                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs & ")"
                 Dim DaData As OleDb.OleDbParameter = CreaParamDaData()
                 Dim AData As OleDb.OleDbParameter = CreaParamAData()
                 DaData.Value = d1
@@ -332,7 +332,7 @@ Public Class Grafico
                     Types &= "'F'"
                 End If
 
-                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")"
+                Dim sql As String = "Select ID from RegistrazioniBASE where Tipo IN (" & Types & ") AND IDPrincipale IN (" & IM.Fonte.IDs & ")"
                 Dim DaData As OleDb.OleDbParameter = CreaParamDaData()
                 Dim AData As OleDb.OleDbParameter = CreaParamAData()
                 DaData.Value = d1
@@ -359,7 +359,7 @@ Public Class Grafico
                 ' Detail arguments start with the one-character prefix from PrefixControparte,
                 ' which selects the record type. 'D' becomes P, A or S and 'C' becomes P or F,
                 ' depending on IM.Modo. Any other letter is used as the type itself.
-                Tipo = Microsoft.VisualBasic.Left(PointSelezionato2.Argument, 1).ToString
+                Tipo = Microsoft.VisualBasic.Left(PointSelezionato2.Argument, 1)
 
 
                 Dim Type As String
@@ -446,7 +446,7 @@ Public Class Grafico
             sSQL.Append(" FROM")
             sSQL.Append(" RegistrazioniBASE")
             sSQL.Append(" WHERE")
-            sSQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")")
+            sSQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs & ")")
             sSQL.Append(" GROUP BY")
             sSQL.Append(" Tipo")
             sSQL.Append(",")
@@ -495,7 +495,7 @@ Public Class Grafico
                 sSQL.Append(" FROM")
                 sSQL.Append(" RegistrazioniBASE")
                 sSQL.Append(" WHERE")
-                sSQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")")
+                sSQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs & ")")
                 sSQL.Append(" GROUP BY")
                 sSQL.Append(" Tipo")
                 sSQL.Append(",")
@@ -1132,8 +1132,8 @@ Public Class Grafico
 
         If b Then
 
-            If TypeOf DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).SeriesDrawOptions Is DevExpress.XtraCharts.BarDrawOptions Then
-                Dim do1 As DevExpress.XtraCharts.BarDrawOptions = DirectCast(DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).SeriesDrawOptions, DevExpress.XtraCharts.BarDrawOptions)
+            If TypeOf e.SeriesDrawOptions Is DevExpress.XtraCharts.BarDrawOptions Then
+                Dim do1 As DevExpress.XtraCharts.BarDrawOptions = DirectCast(e.SeriesDrawOptions, DevExpress.XtraCharts.BarDrawOptions)
 
                 do1.FillStyle.FillMode = DevExpress.XtraCharts.FillMode.Gradient
                 Dim f As DevExpress.XtraCharts.RectangleGradientFillOptions = (TryCast(do1.FillStyle.Options, DevExpress.XtraCharts.RectangleGradientFillOptions))
@@ -1146,8 +1146,8 @@ Public Class Grafico
                 do1.Border.Thickness = 1
             End If
 
-            If TypeOf DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).SeriesDrawOptions Is DevExpress.XtraCharts.PieDrawOptions Then
-                Dim do1 As DevExpress.XtraCharts.PieDrawOptions = DirectCast(DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).SeriesDrawOptions, DevExpress.XtraCharts.PieDrawOptions)
+            If TypeOf e.SeriesDrawOptions Is DevExpress.XtraCharts.PieDrawOptions Then
+                Dim do1 As DevExpress.XtraCharts.PieDrawOptions = DirectCast(e.SeriesDrawOptions, DevExpress.XtraCharts.PieDrawOptions)
 
                 Dim f As DevExpress.XtraCharts.RectangleGradientFillOptions = (TryCast(do1.FillStyle.Options, DevExpress.XtraCharts.RectangleGradientFillOptions))
 
@@ -1232,7 +1232,7 @@ Public Class Grafico
                 If IM.Opzioni.Grafico.Percento Then
                     ' The value is replaced with the text after the cosPercento marker. Without
                     ' the marker the plain value stays.
-                    Dim c1() As String = Split(DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).LegendText, cosPercento)
+                    Dim c1() As String = Split(e.LegendText, cosPercento)
                     If c1.Length > 1 Then
                         v = c1(1)
                     End If
@@ -1241,9 +1241,9 @@ Public Class Grafico
                 If IM.Opzioni.Grafico.Valori Then e.LabelText = a & ": " & v Else e.LabelText = ""
                 ' With a single series the type name is left out of the legend.
                 If IM.SingolaSerie Then
-                    DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).LegendText = a & ": " & v
+                    e.LegendText = a & ": " & v
                 Else
-                    DirectCast(e, DevExpress.XtraCharts.CustomDrawSeriesEventArgs).LegendText = a & ": " & "-" & pt & "- " & v
+                    e.LegendText = a & ": " & "-" & pt & "- " & v
                 End If
 
             End If
@@ -1635,9 +1635,7 @@ Public Class Grafico
 
     Private Sub cmdModificaSelezionati_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdModificaSelezionati.ItemClick
 
-        Dim IDs As String
-        IDs = RecuperaIDs()
-        ModificaSelezionati(IDs)
+        ModificaSelezionati(RecuperaIDs())
 
     End Sub
 
@@ -1724,7 +1722,7 @@ Public Class Grafico
 
         Dim Tipo As Object
 
-        Tipo = Microsoft.VisualBasic.Left(p.Argument, 1).ToString
+        Tipo = Microsoft.VisualBasic.Left(p.Argument, 1)
 
         Select Case Tipo
             Case ("D")

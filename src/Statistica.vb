@@ -77,7 +77,7 @@ Public Class Statistica
         SQL.Append(" WHERE")
         ' IM.Fonte.IDs is placed directly in the IN list and must already be a comma-separated
         ' list of IDs.
-        SQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")")
+        SQL.Append(" IDPrincipale IN (" & IM.Fonte.IDs & ")")
         Dim DA As New OleDbDataAdapter(SQL.ToString, CN)
         ' OleDb binds parameters by position, not by name, so these three must stay in the order
         ' in which RegistrazioniBASE consumes its placeholders.
@@ -190,7 +190,7 @@ Public Class Statistica
 
     Private Sub PivotGridControl1_MouseDown(ByVal sender As Object, ByVal e As Windows.Forms.MouseEventArgs) Handles PivotGridControl1.MouseDown
         'Recupero le informazioni sulla cella
-        Dim HInfo As PivotGridHitInfo = PivotGridControl1.CalcHitInfo(New System.Drawing.Point(e.Location))
+        Dim HInfo As PivotGridHitInfo = PivotGridControl1.CalcHitInfo(e.Location)
 
         'Se il click è stato col destro
         If e.Button = Windows.Forms.MouseButtons.Right Then

@@ -34,7 +34,7 @@ Public Class TopValues
         DT.Clear()
         Dim SQL As New StringBuilder
         SQL.Append("SELECT * FROM RegistrazioniBASE")
-        SQL.Append(" WHERE IDPrincipale IN (" & IM.Fonte.IDs.ToString & ")")
+        SQL.Append(" WHERE IDPrincipale IN (" & IM.Fonte.IDs & ")")
         Dim DA As New OleDbDataAdapter(SQL.ToString, CN)
         ' Passed by position, in the order RegistrazioniBASE declares them.
         DA.SelectCommand.Parameters.AddRange(New OleDbParameter() {CreaParamDaData(), CreaParamAData(), CreaParamModo()})

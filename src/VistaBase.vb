@@ -519,7 +519,7 @@ Public Class VistaBase
         sql.Append(WherePrincipali)
 
         'Pk
-        sql.Append(" AND IDPrincipale IN (" & Me.IM.Fonte.IDs.ToString & ")")
+        sql.Append(" AND IDPrincipale IN (" & Me.IM.Fonte.IDs & ")")
 
         Dim da As New OleDb.OleDbDataAdapter(sql.ToString, Com.CN)
         ' Passed by position, so this order must follow the parameter order expected by

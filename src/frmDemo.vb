@@ -53,9 +53,8 @@ Public Class frmDemo
             End If
         Else
             ' Crea il file demo perchè non c'è ancora.
-            Dim diz As Boolean = CreaDemoFile()
             ' OK only when the file was generated, copied and opened.
-            If diz Then
+            If CreaDemoFile() Then
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Else
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -88,8 +87,7 @@ Public Class frmDemo
             Exit Sub
         End If
 
-        Dim diz As Boolean = CreaDemoFile()
-        If diz Then
+        If CreaDemoFile() Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             Me.DialogResult = Windows.Forms.DialogResult.Cancel

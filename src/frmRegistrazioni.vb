@@ -152,8 +152,7 @@ TipoScelto:
         ' Adding and selecting tabs during Load would raise this event; the type is changed only
         ' after Load ends.
         If NoAction Then Exit Sub
-        Const TRUE_ As Boolean = True
-        Select Case TRUE_
+        Select Case True
             Case e.Page Is XtraTabPagePRE : ImpostaTipo("P")
             Case e.Page Is XtraTabPageASS : ImpostaTipo("A")
             Case e.Page Is XtraTabPageSPE : ImpostaTipo("S")
@@ -191,8 +190,7 @@ TipoScelto:
         End If
     End Sub
     Private Function EndEditRigaCorrente() As Boolean
-        Const TRUE_ As Boolean = True
-        Select Case TRUE_
+        Select Case True
             Case Tipo = "P"
                 If regPRE IsNot Nothing Then
                     regPRE.GridView1.PostEditor()
@@ -281,8 +279,7 @@ TipoScelto:
     End Function
 
     Private Sub cmdAiuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAiuto.Click
-        Const TRUE_ As Boolean = True
-        Select Case TRUE_
+        Select Case True
             Case XtraTabControl1.SelectedTabPage Is XtraTabPagePRE : Aiuto(Me, "100022")
             Case XtraTabControl1.SelectedTabPage Is XtraTabPageASS : Aiuto(Me, "100024")
             Case XtraTabControl1.SelectedTabPage Is XtraTabPageSPE : Aiuto(Me, "100026")
