@@ -486,7 +486,7 @@ Public Module Fz
 
     ''' <summary>
     ''' Funzione che restituisce un valore stringa nella corretta formattazione per le query
-    ''' La stringa violacconica assume il ritorno di DbNull.Value per questo viene usata
+    ''' La stringa vuota assume il ritorno di DbNull.Value per questo viene usata
     ''' principalmente nel caso delle varchar nelle insert o update query.
     ''' </summary>
     ''' <param name="s">La stringa da aggiustare</param>

@@ -591,7 +591,7 @@ Public Class Statistica
 
 #Region "Visualizza"
     ''' <summary>
-    ''' IL cmdVisualizza è uguale al doppio click in cella quindi è uno sheetup che afferma di voler vedere quello che vedremo
+    ''' IL cmdVisualizza è uguale al doppio click in cella quindi è una scorciatoia che afferma di voler vedere quello che vedremo
     ''' ogni caso di questi dà una diversa impostazione della form
     '''</summary>
     ''' <remarks></remarks>

@@ -68,7 +68,7 @@ Public Class frmCreaDocumentoStampa
             Case TypeOf Form Is Calendario
 
                 'L'indinizzo di stampa è automaticamente determinato nel momento in cui
-                'passo il componente sunScheduler che ha tutte le informazioni
+                'passo il componente SchedulerControl1 che ha tutte le informazioni
                 Sottotitolo = "Period: " & CType(Form, Calendario).IM.SottotitoloPERIODO
                 Core = My.Resources.s_CALENDARIO
                 Lista.Add(CType(Form, Calendario).SchedulerControl1)

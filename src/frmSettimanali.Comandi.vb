@@ -3,7 +3,6 @@ Imports DevExpress.Data.Filtering
 Imports System.Data.OleDb
 Imports DevExpress.XtraScheduler
 Imports System.Windows.Forms
-Imports Connection
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraGrid.Columns
