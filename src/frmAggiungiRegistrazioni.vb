@@ -261,7 +261,7 @@ Public Class frmAggiungiRegistrazioni
         dt = New DataTable
         da.FillSchema(dt, SchemaType.Source)
         ' The seed applies only to IDs generated inside this local DataTable.
-        dt.Columns("ID").AutoIncrementSeed = 1073741824L
+        dt.Columns("ID").AutoIncrementSeed = Cos.AutoIncrementSeed
         AddHandler da.RowUpdated, AddressOf da_RowUpdated
         cmb = New OleDbCommandBuilder(da)
         ' Square brackets quote column names such as Data and Note in the generated SQL.

@@ -122,7 +122,7 @@ TipoScelto:
         da.Fill(DT)
         ' New rows get local IDs counting from 2^30 = 1073741824, away from the IDs loaded from
         ' the database.
-        DT.Columns("ID").AutoIncrementSeed = 2 ^ 30
+        DT.Columns("ID").AutoIncrementSeed = Cos.AutoIncrementSeed
         DT.Columns("Data").DefaultValue = Today
     End Sub
     Private Sub ImpostaTipo(ByVal QualeTipo As String)

@@ -298,7 +298,7 @@ Partial Public Class frmSettimanali
         DA.Fill(DT)
         ' 2^30 (1,073,741,824) seeds IDs for rows added in the grid, so new rows stay clear of the
         ' IDs just loaded as long as stored IDs are below that value.
-        DT.Columns("ID").AutoIncrementSeed = 2 ^ 30
+        DT.Columns("ID").AutoIncrementSeed = Cos.AutoIncrementSeed
 
         ' Captions use the long date format of the current culture, one per band from DaData
         ' onwards.

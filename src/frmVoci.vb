@@ -128,7 +128,7 @@ Public Class frmVoci
 
         ' The seed is set after the import, so imported rows keep their IDs. Only rows added here
         ' get IDs counted from this seed.
-        DT.Columns.Item("ID").AutoIncrementSeed = 1073741824
+        DT.Columns.Item("ID").AutoIncrementSeed = Cos.AutoIncrementSeed
 
         'VALORI AL MOMENTO DI INSERIMENTO
         If NomeDefault <> "" Then
