@@ -297,7 +297,8 @@ Partial Public Class frmSettimanali
         dxSettimana.ClosePopup()
 
         ' The save prompt appears only when the chosen date falls outside the current period.
-        ' Within it, the period is rebuilt and Query runs without asking.
+        ' Within it, unsaved edits stay as they are; without any, the period is rebuilt and Query
+        ' runs without asking.
         If DateNavigator1.DateTime < IM.Periodo.DaData Or DateNavigator1.DateTime >= IM.Periodo.AData Then
             If Modifiche() Then
                 Risposta = DialogSalvare()
@@ -308,6 +309,8 @@ Partial Public Class frmSettimanali
                         Exit Sub
                 End Select
             End If
+        ElseIf Modifiche() Then
+            Exit Sub
         End If
 
 

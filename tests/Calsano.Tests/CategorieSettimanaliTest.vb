@@ -135,6 +135,9 @@ Public Class CategorieSettimanaliTest
                        g.SetRowCellValue(Riga(g, "Nome", "Filiale"), "colOre1G1", Nothing)
                        g.SetRowCellValue(Riga(g, "Nome", "Magazzino"), "colOre2G2", 3D)
                        g.SetRowCellValue(Riga(g, "Nome", "Magazzino"), "colNoteG3", "no hours")
+                       ' A day of the shown week picked in the week popup keeps the unsaved edits.
+                       f.DateNavigator1.DateTime = d0
+                       f.ChiudiPopup()
                        f.cmdOK.PerformClick()
                    End Sub)
                    ' Sede's hours are updated, the emptied Filiale entry is deleted, Magazzino's hours are added (Presenze = the hours' sum) and its day with only a note is not sent.
